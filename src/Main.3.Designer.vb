@@ -1,0 +1,54 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents edrstsnt As System.Windows.Forms.TextBox
+    Friend WithEvents edrstrcvd As System.Windows.Forms.TextBox
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents btnLog As System.Windows.Forms.Button
+    Friend WithEvents edqth As System.Windows.Forms.TextBox
+    Friend WithEvents edcomments As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents SendCatchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CatchesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FragmentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearAllBuffersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LiveXCacheToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SplashToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SocketErrorsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuickSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PropNETWebSiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LivexOutputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsersGuideToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents cboBand As System.Windows.Forms.ComboBox
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblMode As System.Windows.Forms.Label
+    Friend WithEvents cboRadioModes As System.Windows.Forms.ComboBox
+    Friend WithEvents lblfreq As System.Windows.Forms.Label
+    Friend WithEvents edfreq As System.Windows.Forms.TextBox
+    Friend WithEvents cbCatEnable As System.Windows.Forms.CheckBox
+    Friend WithEvents LurkerModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnpStatus As System.Windows.Forms.Label
+    Friend WithEvents ChangeBackgroudnColorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents btnOutputGain As System.Windows.Forms.Button
+    Friend WithEvents btnInputGain As System.Windows.Forms.Button
+    Friend WithEvents SummaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents scalebox As System.Windows.Forms.PictureBox
+    Friend WithEvents waterfall As System.Windows.Forms.PictureBox
+    Friend WithEvents tmrFirstRun As System.Windows.Forms.Timer
+    Friend WithEvents btnTX As System.Windows.Forms.Button
+    Friend WithEvents btnRX As System.Windows.Forms.Button
+    Friend WithEvents pnlServer1 As System.Windows.Forms.Panel
+    Friend WithEvents btnID As System.Windows.Forms.Button
+    Friend WithEvents btnQSO As System.Windows.Forms.Button
+    Friend WithEvents TimeTestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

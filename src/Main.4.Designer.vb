@@ -1,0 +1,50 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents btnMacro0 As System.Windows.Forms.Button
+    Friend WithEvents btnMacro1 As System.Windows.Forms.Button
+    Friend WithEvents btnMacro2 As System.Windows.Forms.Button
+    Friend WithEvents btnMacro3 As System.Windows.Forms.Button
+    Friend WithEvents btnMacro4 As System.Windows.Forms.Button
+    Friend WithEvents btnMacro5 As System.Windows.Forms.Button
+    Friend WithEvents btnMacro6 As System.Windows.Forms.Button
+    Friend WithEvents btnMacro7 As System.Windows.Forms.Button
+    Friend WithEvents btnMacro8 As System.Windows.Forms.Button
+    Friend WithEvents btnMacro9 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents mnuOptionsHideWaterFall As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblDateTime As System.Windows.Forms.Label
+    Friend WithEvents lblRobotStatus As System.Windows.Forms.Label
+    Friend WithEvents lblStatusIMD As System.Windows.Forms.Label
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents lblStatus As System.Windows.Forms.Label
+    Friend WithEvents lblRadioModel As System.Windows.Forms.Label
+    Friend WithEvents lblTimeToTX As System.Windows.Forms.Label
+    Friend WithEvents stlblVersion As System.Windows.Forms.Label
+    Friend WithEvents stlbMessage As System.Windows.Forms.Label
+    Friend WithEvents ParagraphMarkersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TXBuf As Pnp.TextBoxLines.TextBoxEx
+    Friend WithEvents ClearRXBufferToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearTXBufferToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblServer As System.Windows.Forms.Label
+    Friend WithEvents mnuEnableRobot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowLevelMetersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smeter0 As System.Windows.Forms.Panel
+    Friend WithEvents smeter1 As System.Windows.Forms.Panel
+    Friend WithEvents smeter2 As System.Windows.Forms.Panel
+    Friend WithEvents smeter5 As System.Windows.Forms.Panel
+    Friend WithEvents smeter4 As System.Windows.Forms.Panel
+    Friend WithEvents smeter3 As System.Windows.Forms.Panel
+    Friend WithEvents smeter6 As System.Windows.Forms.Panel
+    Friend WithEvents smeter7 As System.Windows.Forms.Panel
+    Friend WithEvents smeter8 As System.Windows.Forms.Panel
+    Friend WithEvents smeter9 As System.Windows.Forms.Panel
+    Friend WithEvents btnRobot As System.Windows.Forms.Button
+    Friend WithEvents wftimer As System.Windows.Forms.Timer
+    Friend WithEvents RxBuf As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,64 @@
+Partial Class config
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents TabPageAnchor As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents txtBand1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand24 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBand21 As System.Windows.Forms.TextBox
+    Friend WithEvents cboModes As System.Windows.Forms.ComboBox
+    Friend WithEvents lblfreq0 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq1 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq2 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq3 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq4 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq9 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq8 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq7 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq6 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq5 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq10 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq11 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq12 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq13 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq14 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq15 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq16 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq17 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq18 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq19 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq20 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq21 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq22 As System.Windows.Forms.Label
+    Friend WithEvents lblfreq23 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents btnUpdate As System.Windows.Forms.Button
+
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents cboPal As System.Windows.Forms.ComboBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents udPALPF As System.Windows.Forms.NumericUpDown
+End Class
