@@ -241,7 +241,7 @@ Partial Public Class Main
 
     Return True
   End Function
-  Private Sub Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+  Private Sub Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     ' Closing is refused while transmitting.
     If (Transmitting) Then
       MessageBox.Show("Unable to close application while transmitting, please wait", "Unable to close", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -7,7 +7,7 @@ Partial Public Class Main
 
 #Region " "
 
-    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         isAbort = False
         NotifyIcon1.Icon = Me.Icon
         ' Makes relative paths resolve against the program folder rather than whatever folder the

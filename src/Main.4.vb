@@ -437,7 +437,7 @@ Partial Public Class Main
         ' Only the preamble, framed by line feeds, goes out now.
         pskcoreLib.fnSendTXString(vbLf & preamble & vbLf)
     End Sub
-    Private Sub PreambleTimer_Timeout()
+    Private Sub PreambleTimer_Timeout() Handles PreambleTimer.Elapsed
         ' Disabled first so the payload is sent once per beacon.
         PreambleTimer.Enabled = False
         pskcoreLib.fnSendTXString(payload & vbLf)
@@ -531,7 +531,7 @@ Partial Public Class Main
         th.Start()
     End Sub
 
-    Private Sub Main_Resize(sender As Object, e As EventArgs)
+    Private Sub Main_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         If Not appenabled Then Exit Sub
         ' Minimizing hides the form behind the tray icon. Any other state saves the bounds with
         ' SaveSetting under "PNP" and the form name.

@@ -85,6 +85,29 @@ Partial Public Class Main
     Private fOverload As Boolean
 #End Region
 
+    Public Sub New()
+        InitializeComponent()
+        handler = New ThreadExceptionHandler
+        AddHandler Application.ThreadException, AddressOf handler.Application_ThreadException
+        CatchBuffer = New Label() {catch0, catch1, catch2, catch3, catch4, catch5, catch6, catch7, catch8}
+        FreqBuffer = New Label() {freq0, freq1, freq2, freq3, freq4, freq5, freq6, freq7, freq8}
+        RXBuffer = New TextBox() {RxBuf0, RxBuf1, RxBuf2, RxBuf3, RxBuf4, RxBuf5, RxBuf6, RxBuf7, RxBuf8}
+        MMLevel = New Panel() {smeter0, smeter1, smeter2, smeter3, smeter4, smeter5, smeter6, smeter7, smeter8, smeter9}
+        MacroButtons = New Button() {btnMacro0, btnMacro1, btnMacro2, btnMacro3, btnMacro4, btnMacro5, btnMacro6, btnMacro7, btnMacro8, btnMacro9}
+        ' dcd covers channel+2 of the top channel, which SendBeacon's busy search reads.
+        ReDim fft(1023), imd(8), dcd(10), FreqArray(9), SigArray(9)
+        For x As Integer = 0 To 8
+            imd(x) = 999
+            GlobalStuff.clsGlobal.Notches(x) = New clsNotch
+        Next
+        CatchQueue = New Queue(Of String)
+        PartialQueue = New Queue(Of String)
+        TimeOutTimer = New System.Timers.Timer With {.SynchronizingObject = Me, .AutoReset = False}
+        SelfIdTimer = New System.Timers.Timer(3600000) With {.SynchronizingObject = Me}
+        PreambleTimer = New System.Timers.Timer With {.SynchronizingObject = Me, .AutoReset = False}
+        myrig = New clsRigDDE
+    End Sub
+
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -1,0 +1,77 @@
+Imports Pnp.GlobalStuff
+
+Partial Public Class Main
+    Inherits System.Windows.Forms.Form
+
+#Region "Start and exit"
+    Private fInFormClosing As Boolean
+
+    ''' <summary>
+    ''' Main_FormClosing calls Application.Exit, which under Mono raises FormClosing again for this
+    ''' form (the .NET Framework does not), so a nested call is passed over.
+    ''' </summary>
+    Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
+        If fInFormClosing Then Exit Sub
+        fInFormClosing = True
+        Try
+            MyBase.OnFormClosing(e)
+        Finally
+            fInFormClosing = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Opens the sound cards named in the settings and places the nine receive channels.
+    ''' </summary>
+    Private Sub StartSoundCards()
+        pskcoreLib.fnStartSoundCard(Me.Handle.ToInt32, clsGlobal.MySettings.DeviceIn, clsGlobal.MySettings.DeviceOut, 9)
+        For x As Integer = 0 To 8
+            pskcoreLib.fnSetRXFrequency(clsGlobal.MySettings.Channels(x) + 50, clsGlobal.MySettings.AFCWidth, x)
+        Next
+        clsGlobal.txfrequency = clsGlobal.MySettings.TXFreq
+        pskcoreLib.fnSetTXFrequency(clsGlobal.txfrequency)
+    End Sub
+
+    ''' <summary>
+    ''' Saves what must persist and stops the sound card. A start that stopped before loading
+    ''' (expired or not set up) has nothing to save.
+    ''' </summary>
+    Public Sub PerformExitFunctions()
+        If Not appenabled Then Exit Sub
+        appenabled = False
+        clsGlobal.MySettings.Write()
+        clsGlobal.SaveArrayList(clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\LivexCache", clsGlobal.CatchCache)
+        If clsGlobal.CatchListFileName <> "" Then clsGlobal.SaveCatchList(clsGlobal.CatchListFileName)
+        pskcoreLib.fnStopSoundCard()
+    End Sub
+#End Region
+
+#Region "Modes and display"
+    Private Sub SetLurkerMode(ByVal state As Boolean)
+        clsGlobal.MySettings.LurkerMode = state
+        LurkerModeToolStripMenuItem.Checked = state
+        If state Then lblTimeToTX.Text = ""
+        DoPnpStatus()
+    End Sub
+
+    Private Sub SelfId() Handles SelfIdTimer.Elapsed
+        If clsGlobal.Enablepropnet And Not clsGlobal.Transmitting Then SendBeacon()
+    End Sub
+
+    Private Sub ChangeColors(ByVal clr As Color)
+        Me.BackColor = clr
+    End Sub
+
+    Private Sub SetWaterfallHeight(ByVal height As Integer)
+        pnlDisplay.Height = height
+    End Sub
+
+    ''' <summary>
+    ''' Opens webAddress in the browser; runs on its own thread.
+    ''' </summary>
+    Private Sub ShowWebSite()
+        OpenDocument(webAddress)
+    End Sub
+#End Region
+
+End Class

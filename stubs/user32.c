@@ -1,0 +1,35 @@
+/*
+ * Stand-in for user32.dll's PostMessageA, which Mono on Linux does not have.
+ * Built as libuser32.so beside Pnp.exe. It posts the message into Mono's Windows Forms queue by
+ * calling System.Windows.Forms.XplatUI.PostMessage through the Mono runtime's exported API, so
+ * the window's WndProc receives it on the UI thread as on Windows.
+ */
+#include <stdint.h>
+
+extern void *mono_get_root_domain(void);
+extern void *mono_thread_attach(void *domain);
+extern void *mono_image_loaded(const char *name);
+extern void *mono_class_from_name(void *image, const char *name_space, const char *name);
+extern void *mono_class_get_method_from_name(void *klass, const char *name, int param_count);
+extern void *mono_runtime_invoke(void *method, void *obj, void **params, void **exc);
+extern void *mono_object_unbox(void *obj);
+
+int PostMessageA(int hwnd, int msg, int wparam, int lparam)
+{
+    static void *method;
+    intptr_t h = hwnd, w = wparam, l = lparam;
+    int m = msg;
+    void *args[4] = { &h, &m, &w, &l };
+    void *exc = 0, *ret;
+
+    mono_thread_attach(mono_get_root_domain());
+    if (!method) {
+        void *image = mono_image_loaded("System.Windows.Forms");
+        void *klass = image ? mono_class_from_name(image, "System.Windows.Forms", "XplatUI") : 0;
+        method = klass ? mono_class_get_method_from_name(klass, "PostMessage", 4) : 0;
+        if (!method)
+            return 0;
+    }
+    ret = mono_runtime_invoke(method, 0, args, &exc);
+    return (!exc && ret) ? *(uint8_t *)mono_object_unbox(ret) : 0;
+}
