@@ -16,7 +16,7 @@ Public Structure tsetting
     Public AntGain, AntHeight, AntDir, Altitude As Integer
     Public BackgroundColor, BusyDelay, SelfDelay, WatchDogTimer, WaterFallSpeed, wfHeight As Integer
     Public CatEnable, DCDAboveBelow, DTR, RTS, EnableCWID, EnableCWID_QSO As Boolean
-    Public HideWaterfall, LivexEnable, LurkerMode, ParaMarks, ShowUTC, WatchDogEnable As Boolean
+    Public HideWaterfall, LivexEnable, LurkerMode, ParaMarks, ShowUTC, WatchDogEnable, EnableMarquee As Boolean
     Public RadioAutoStart, RadioPTT As Boolean
     Public FFTAverage, FFTMaxScale, FFTClip, Radio, PropNetMap, DeviceIn, DeviceOut As Integer
     Public FirstName, QTH, County, TenTen, VP, EPC, P070, Email, WebSite As String
@@ -129,6 +129,7 @@ Public Structure tsetting
         Item(d, reading, "LurkerMode", LurkerMode, False)
         Item(d, reading, "ParaMarks", ParaMarks, False)
         Item(d, reading, "ShowUTC", ShowUTC, True)
+        Item(d, reading, "EnableMarquee", EnableMarquee, False)
         Item(d, reading, "WatchDogEnable", WatchDogEnable, True)
         Item(d, reading, "RadioAutoStart", RadioAutoStart, False)
         Item(d, reading, "RadioPTT", RadioPTT, False)
