@@ -11,17 +11,14 @@ Namespace NDde.Client
 
     Public Class DdeAdviseEventArgs
         Inherits EventArgs
-        Public ReadOnly Property Item As String
         Public ReadOnly Property Text As String
-        Public Sub New(ByVal item As String, ByVal text As String)
-            Me.Item = item
+        Friend Sub New(ByVal text As String)
             Me.Text = text
         End Sub
     End Class
 
     Public Class DdeDisconnectedEventArgs
         Inherits EventArgs
-        Public ReadOnly Property IsServerInitiated As Boolean = True
     End Class
 
     Public Class DdeClient
@@ -32,7 +29,7 @@ Namespace NDde.Client
         Private ReadOnly fSync As ISynchronizeInvoke
         Private ReadOnly fAdvised As New Dictionary(Of String, String)
         Private fTimer As Threading.Timer
-        Public ReadOnly Property IsConnected As Boolean
+        Private fConnected As Boolean
 
         Public Sub New(ByVal service As String, ByVal topic As String)
             Me.New(service, topic, Nothing)
@@ -44,7 +41,7 @@ Namespace NDde.Client
             fSync = synchronizingObject
         End Sub
 
-        Public Shared ReadOnly Property ServerFile As String
+        Private Shared ReadOnly Property ServerFile As String
             Get
                 Dim f As String = Environment.GetEnvironmentVariable("NDDE_SERVER")
                 If String.IsNullOrEmpty(f) Then f = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ddeserver.txt")
@@ -68,18 +65,18 @@ Namespace NDde.Client
 
         Public Sub Connect()
             If ReadItems() Is Nothing Then Throw New InvalidOperationException("The client failed to connect to """ & fService & "|" & fTopic & """. Make sure the server application is running and that it supports the specified service name and topic name pair.")
-            _IsConnected = True
+            fConnected = True
             fTimer = New Threading.Timer(AddressOf Poll, Nothing, 300, 300)
         End Sub
 
         Public Sub Disconnect()
-            _IsConnected = False
+            fConnected = False
             If fTimer IsNot Nothing Then fTimer.Dispose()
             fTimer = Nothing
         End Sub
 
         Private Sub CheckConnected()
-            If Not IsConnected Then Throw New InvalidOperationException("The client is not connected.")
+            If Not fConnected Then Throw New InvalidOperationException("The client is not connected.")
         End Sub
 
         Public Function Request(ByVal item As String, ByVal timeout As Integer) As String
@@ -97,7 +94,7 @@ Namespace NDde.Client
         End Sub
 
         Public Function TryExecute(ByVal command As String, ByVal timeout As Integer) As Integer
-            If Not IsConnected Then Return 1
+            If Not fConnected Then Return 1
             File.AppendAllText(ServerFile, fService & "|" & fTopic & "|EXECUTE=" & command & Environment.NewLine)
             Return 0
         End Function
@@ -119,7 +116,7 @@ Namespace NDde.Client
                     Dim value As String = Nothing
                     If items.TryGetValue(item, value) AndAlso value <> fAdvised(item) Then
                         fAdvised(item) = value
-                        Dim args As New DdeAdviseEventArgs(item, value)
+                        Dim args As New DdeAdviseEventArgs(value)
                         Raise(Sub() RaiseEvent Advise(Me, args))
                     End If
                 Next
