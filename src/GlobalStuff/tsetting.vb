@@ -21,6 +21,8 @@ Public Structure tsetting
     Public FFTAverage, FFTMaxScale, FFTClip, Radio, PropNetMap, DeviceIn, DeviceOut As Integer
     Public FirstName, QTH, County, TenTen, VP, EPC, P070, Email, WebSite As String
     Public Host1, Host2, Host3 As String
+    Public TimeServer As String
+    Public TimePort As Integer
     Public port1, port2, port3 As Integer
     Public PTTPortName, PalFile, RadioClientCmdr, RadioClientHrd As String
     Public PalPF As Single
@@ -155,6 +157,8 @@ Public Structure tsetting
         Item(d, reading, "port1", port1, 14580)
         Item(d, reading, "port2", port2, 14580)
         Item(d, reading, "port3", port3, 14580)
+        Item(d, reading, "TimeServer", TimeServer, "time.nist.gov")
+        Item(d, reading, "TimePort", TimePort, 13)
         Item(d, reading, "PTTPortName", PTTPortName, "NONE")
         Item(d, reading, "PalFile", PalFile, "default")
         Item(d, reading, "PalPF", PalPF, 1)
