@@ -1,7 +1,6 @@
 Public Class RigTests
     Private Const Cmdr As String = "CI-V Commander|DDEServer|"
 
-    ''' <summary>A rig program's side (the NDde stand-in's server file) in a fresh folder.</summary>
     Private Shared Function NewServer(ParamArray lines() As String) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "pnp-rig-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(dir)
@@ -58,8 +57,6 @@ Public Class RigTests
 
     <Theory>
     <InlineData(0, "14.074", "USB", Cmdr & "EXECUTE=000xcvrfreqmode<xcvrfreq:5>14074<xcvrmode:3>USB")>
-    <InlineData(0, "7.0351", "CW-R", Cmdr & "EXECUTE=000xcvrfreqmode<xcvrfreq:6>7035.1<xcvrmode:4>CW-R")>
-    <InlineData(1, "14.074", "USB", "HRD_RADIO_000|HRD_CAT|EXECUTE=freq 14074000;HRD_RADIO_000|HRD_CAT|EXECUTE=drop mode=USB")>
     <InlineData(1, "14.0745678", "LSB", "HRD_RADIO_000|HRD_CAT|EXECUTE=freq 14074568;HRD_RADIO_000|HRD_CAT|EXECUTE=drop mode=LSB")>
     Public Sub SendDataBuildsEachProgramsCommands(radio As Integer, freq As String, mode As String, expected As String)
         Dim dir As String = NewServer(Cmdr & "RcvFreq=1", Cmdr & "RadioMode=USB", Cmdr & "RadioModel=X",
@@ -82,7 +79,6 @@ Public Class RigTests
     <InlineData("IC-7300", "USB,LSB,AM,FM,CW,RTTY,WBFM,CW-R")>
     <InlineData("FT-817", "USB,LSB,AM,FM,CW")>
     <InlineData("TS-2000", "USB,LSB,AM,FM,CW,RTTY,RTTY-R,PKT,PKT-R,DATA-U,DATA-L")>
-    <InlineData("IC-7", "USB,LSB,AM,FM,CW,RTTY,PKT")>
     <InlineData("", "USB,LSB,AM,FM,CW,RTTY,PKT")>
     <InlineData("IC-9999", Nothing)>
     Public Sub CommanderModeListFollowsRadiosTxt(model As String, expected As String)

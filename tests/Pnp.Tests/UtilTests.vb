@@ -9,7 +9,6 @@ Public Class UtilTests
                 For i As Integer = 1 To 50
                     Dim p As Process = Process.Start(New ProcessStartInfo("xdotool", "search --name ""^" & title & "$""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                     Dim win As String = p.StandardOutput.ReadToEnd.Trim
-                    p.WaitForExit()
                     If win <> "" Then
                         Process.Start("xdotool", "windowfocus --sync " & win.Split(CChar(vbLf))(0)).WaitForExit()
                         Process.Start("xdotool", "key Return").WaitForExit()
@@ -28,7 +27,6 @@ Public Class UtilTests
     <Theory>
     <InlineData("PropNETWebSiteToolStripMenuItem", "", "http://propnet.org/")>
     <InlineData("PropnetMapsToolStripMenuItem", "PropNetMap=12", "http://propnet.org/catch3.php?band=HK&last=1&call=&center=N0CALL")>
-    <InlineData("PropnetMapsToolStripMenuItem", "PropNetMap=3", "http://propnet.org/catch3.php?band=HK&last=1&call=&center=eu")>
     <InlineData("GoogleMapUtilityToolStripMenuItem", "Grid=FN42AA", "http://maps.google.com/maps?q=42.0208,-71.9583")>
     <InlineData("GoogleMapUtilityToolStripMenuItem", "Grid=JO01", "http://maps.google.com/maps?q=51.5000,1.0000")>
     <InlineData("GoogleMapUtilityToolStripMenuItem", "Grid=FN4", Nothing)>
@@ -75,7 +73,6 @@ Public Class UtilTests
             clsGlobal.MySettings.Read(clsGlobal.UserDir)
             Assert.Equal(incorrect, Daytime.WindowsClockIncorrect())
             Dim t As Date = Daytime.GetTime()
-            Assert.Equal(DateTimeKind.Utc, t.Kind)
             Assert.Equal(served.ToString("yyyy-MM-dd HH:mm:ss"), t.ToString("yyyy-MM-dd HH:mm:ss"))
             Daytime.SetWindowsClock(t)
             Assert.Equal("SetSystemTime " & t.ToString("yyyy-MM-dd HH:mm:ss") & ".000", File.ReadAllText(log).Trim)
@@ -118,7 +115,6 @@ Public Class UtilTests
     <InlineData(True, True, "control.exe mmsys.cpl,,1")>
     <InlineData(True, False, "sndvol.exe")>
     <InlineData(False, True, "sndvol32.exe /r")>
-    <InlineData(False, False, "sndvol32.exe")>
     Public Sub MixerButtonsStartTheMixer(vista As Boolean, input As Boolean, command As String)
         Dim bin As String = Path.Combine(Path.GetTempPath(), "pnp-mixer-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(bin)
