@@ -476,7 +476,7 @@ Partial Public Class Main
 
 
     End Sub
-    Private Sub DisablePropnetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisablePropnetToolStripMenuItem.Click
+    Private Sub DisablePropnetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisablePropnetToolStripMenuItem.Click, btnQSO.Click
         clsGlobal.Enablepropnet = Not clsGlobal.Enablepropnet
 
         PropNet_AutoID(clsGlobal.Enablepropnet)

@@ -137,12 +137,12 @@ Partial Public Class Main
 
     '================================================================================
     Private Sub SwitchToTXToolStripMenuItem_Click(ByVal sender As System.Object, _
-                         ByVal e As System.EventArgs) Handles SwitchToTXToolStripMenuItem.Click
+                         ByVal e As System.EventArgs) Handles SwitchToTXToolStripMenuItem.Click, btnTX.Click
         clsGlobal.TXRX(True, clsGlobal.MySettings.TXFreq)
     End Sub
 
     Private Sub SwitchToRXToolStripMenuItem_Click(ByVal sender As System.Object, _
-                         ByVal e As System.EventArgs) Handles SwitchToRXToolStripMenuItem.Click
+                         ByVal e As System.EventArgs) Handles SwitchToRXToolStripMenuItem.Click, btnRX.Click
         clsGlobal.TXRX(False, clsGlobal.MySettings.TXFreq)
     End Sub
 
@@ -170,7 +170,7 @@ Partial Public Class Main
 
     '================================================================================
     Private Sub TXPropnetIDToolStripMenuItem_Click(ByVal sender As System.Object, _
-                              ByVal e As System.EventArgs) Handles mnuTXPropNetID.Click
+                              ByVal e As System.EventArgs) Handles mnuTXPropNetID.Click, btnID.Click
         SendBeacon()
     End Sub
 

@@ -47,6 +47,10 @@ Partial Public Class Main
 #End Region
 
 #Region "Modes and display"
+    ''' <summary>
+    ''' RX only mode: SendBeacon sends nothing, Timer2's countdown stops and the status line shows
+    ''' an Auto ID rate of 0.
+    ''' </summary>
     Private Sub SetLurkerMode(ByVal state As Boolean)
         clsGlobal.MySettings.LurkerMode = state
         LurkerModeToolStripMenuItem.Checked = state
@@ -54,8 +58,12 @@ Partial Public Class Main
         DoPnpStatus()
     End Sub
 
+    ''' <summary>
+    ''' Sends an ID now (first run, the hourly self ID, the selfid menu and the return to auto ID
+    ''' mode); only in auto ID mode and not over a transmission already going.
+    ''' </summary>
     Private Sub SelfId() Handles SelfIdTimer.Elapsed
-        If clsGlobal.Enablepropnet And Not clsGlobal.Transmitting Then SendBeacon()
+        If appenabled And clsGlobal.Enablepropnet And Not clsGlobal.Transmitting Then SendBeacon()
     End Sub
 
     Private Sub ChangeColors(ByVal clr As Color)

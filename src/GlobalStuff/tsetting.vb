@@ -165,10 +165,45 @@ Public Structure tsetting
             Item(d, reading, "Squelch" & x, Squelch(x), 20)
         Next
         For x = 0 To MacroText.Length - 1
-            Item(d, reading, "MacroId" & x, MacroId(x), "")
-            Item(d, reading, "MacroText" & x, MacroText(x), "")
+            Item(d, reading, "MacroId" & x, MacroId(x), DefaultMacros(x * 2))
+            Item(d, reading, "MacroText" & x, MacroText(x), DefaultMacros(x * 2 + 1))
         Next
     End Sub
+
+    ''' <summary>
+    ''' Button text and macro text of the three banks of ten macros, in pairs.
+    ''' </summary>
+    Private Shared ReadOnly DefaultMacros() As String = { _
+        "CQ", "<TX>CQ CQ CQ de <MYCALL> <MYCALL> <MYCALL> pse k<LF><RX>", _
+        "Answer", "<TX><CALL> <CALL> de <MYCALL> <MYCALL> kn<LF><RX>", _
+        "Start", "<TX><LF><CALL> de <MYCALL><LF>", _
+        "RST", "Thanks for the call <NAME>. Your RST is <RST>.<LF>", _
+        "Name/QTH", "My name is <MYNAME> and my QTH is <MYQTH>, grid <MYGRID>.<LF>", _
+        "BTU", "<LF>btu <CALL> de <MYCALL> kn<LF><RX>", _
+        "73", "<LF>Thanks for the QSO <NAME>, 73. <CALL> de <MYCALL> sk<LF><RX>", _
+        "CW ID", "<CWID>", _
+        "UTC", "<DATETIME_UTC> UTC ", _
+        "RX Clear", "<RXCLEAR>", _
+        "QRZ?", "<TX>QRZ? de <MYCALL> k<LF><RX>", _
+        "AGN?", "<LF>Please repeat, <CALL> de <MYCALL> kn<LF><RX>", _
+        "Grid", "My grid is <MYGRID>.<LF>", _
+        "County", "My county is <MYCOUNTY>.<LF>", _
+        "Email", "My email is <MYEMAIL><LF>", _
+        "Web", "My web site is <MYWEB><LF>", _
+        "10-10", "My 10-10 number is <MYTENTEN>.<LF>", _
+        "Clubs", "VP <MYVP>  EPC <MYEPC>  070 <MY070><LF>", _
+        "QRL?", "<TX>QRL? de <MYCALL><LF><RX>", _
+        "SK", "<LF>sk<LF><RX>", _
+        "CQ DX", "<TX>CQ DX CQ DX de <MYCALL> <MYCALL> pse k<LF><RX>", _
+        "Long CQ", "<TX>CQ CQ CQ de <MYCALL> <MYCALL> <MYCALL><LF>CQ CQ CQ de <MYCALL> <MYCALL> <MYCALL> pse k<LF><RX>", _
+        "Calls", "<CALL> de <MYCALL> ", _
+        "Over", "<LF><CALL> de <MYCALL> kn<LF>", _
+        "Name", "My name is <MYNAME> <MYNAME>.<LF>", _
+        "QTH", "My QTH is <MYQTH> <MYQTH>.<LF>", _
+        "Time", "Local time <DATETIME><LF>", _
+        "ID", "<LF>de <MYCALL><LF>", _
+        "QRT", "<LF>73 de <MYCALL> QRT<LF><RXCLEAR>", _
+        "RX", "<RX>"}
 
     Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As String, ByVal def As String)
         If Not reading Then

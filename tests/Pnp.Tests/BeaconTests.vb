@@ -1,0 +1,137 @@
+Imports System.Timers
+
+Public Class BeaconTests
+    ''' <summary>Ends a test: the preamble timer is stopped before the form goes.</summary>
+    Private Shared Sub Finish(ByVal m As Main)
+        CType(GetPrivate(m, "PreambleTimer"), Timer).Stop()
+        StopMain(m)
+    End Sub
+
+    <Fact>
+    Public Sub IdButtonSendsPreambleThenPayloadWithCrc()
+        Dim m As Main = StartMain("Preamble=PNP")
+        Try
+            SetPrivate(m, "TXCountDown", 5)
+            m.btnID.PerformClick()
+            Assert.True(CType(GetPrivate(m, "PreambleTimer"), Timer).Enabled)
+            Assert.True(Pump(2000, Function() m.RxBuf4.Text.Contains("PNP")))
+            Assert.DoesNotContain("N0CALL", m.RxBuf4.Text)
+            Assert.True(Pump(12000, Function() m.RxBuf4.Text.Contains("^") AndAlso Not clsGlobal.Transmitting))
+            Dim line As String = m.RxBuf4.Lines.First(Function(l) l.Contains("^"))
+            Assert.Matches("^N0CALL>hk:\[fn42aa\]PHG5130/\^[0-9A-F]{4}$", line)
+            Assert.True(clsGlobal.CRCCheck(line))
+            Assert.Equal(line, m.catch4.Text)
+            Assert.Contains(CInt(GetPrivate(m, "TXCountDown")), {570, 600, 630})
+        Finally
+            Finish(m)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The TX frequency 1500 lies in channel 4 (channels 100 Hz wide from 1050); busy channels
+    ''' move the beacon to another channel's centre, or skip it for BusyDelay minutes.
+    ''' </summary>
+    <Theory>
+    <InlineData(False, "4", 1600)>
+    <InlineData(False, "4 5", 1400)>
+    <InlineData(False, "4 5 3", 1700)>
+    <InlineData(False, "4 5 3 6", 1300)>
+    <InlineData(False, "4 5 3 6 2", 0)>
+    <InlineData(False, "5 6", 1500)>
+    <InlineData(True, "5", 1700)>
+    <InlineData(True, "6 4", 1300)>
+    <InlineData(True, "6 2", 0)>
+    <InlineData(True, "3 7", 1500)>
+    Public Sub BusyChannelsMoveTheBeacon(ByVal aboveBelow As Boolean, ByVal busy As String, ByVal freq As Integer)
+        Dim m As Main = StartMain("DCDAboveBelow=" & aboveBelow, "BusyDelay=7")
+        Try
+            SetPrivate(m, "TXCountDown", 5)
+            Dim dcd() As Boolean = GetPrivate(m, "dcd")
+            For Each c As String In busy.Split(" "c)
+                dcd(CInt(c)) = True
+            Next
+            CallPrivate(m, "SendBeacon")
+            If freq = 0 Then
+                Assert.Equal(420, GetPrivate(m, "TXCountDown"))
+                Assert.Equal(0, pskcoreLib.fnGetTXCharsRemaining())
+                Assert.False(CType(GetPrivate(m, "PreambleTimer"), Timer).Enabled)
+            Else
+                Assert.Equal(freq, clsGlobal.txfrequency)
+                Assert.True(pskcoreLib.fnGetTXCharsRemaining() > 0)
+            End If
+        Finally
+            Finish(m)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RxOnlyModeSendsNothing()
+        Dim m As Main = StartMain()
+        Try
+            m.LurkerModeToolStripMenuItem.PerformClick()
+            Assert.True(clsGlobal.MySettings.LurkerMode)
+            Assert.Contains("Auto ID Rate: 0/hr", m.pnpStatus.Text)
+            SetPrivate(m, "TXCountDown", 1)
+            CallPrivate(m, "Timer2_Tick", m, EventArgs.Empty)
+            Assert.Equal(1, GetPrivate(m, "TXCountDown"))
+            m.btnID.PerformClick()
+            m.SelfidToolStripMenuItem.PerformClick()
+            Pump(300)
+            Assert.False(clsGlobal.Transmitting)
+            Assert.Equal(0, pskcoreLib.fnGetTXCharsRemaining())
+            Assert.Equal("", m.RxBuf4.Text)
+            m.LurkerModeToolStripMenuItem.PerformClick()
+            Assert.False(m.LurkerModeToolStripMenuItem.Checked)
+            Assert.Contains("Auto ID Rate: 6/hr", m.pnpStatus.Text)
+        Finally
+            Finish(m)
+        End Try
+    End Sub
+
+    <Theory>
+    <InlineData("<TX>CQ de <MYCALL><RX>", "CQ de N0CALL")>
+    <InlineData("", "")>
+    Public Sub MacroClickSendsTheExpandedText(ByVal macro As String, ByVal sent As String)
+        Dim m As Main = StartMain("MacroText0=" & macro)
+        Try
+            Dim started As Boolean = False
+            CallPrivate(m, "btnMacro0_MouseUp", m.btnMacro0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Pump(8000, Function()
+                           started = started Or clsGlobal.Transmitting
+                           Return If(sent = "", False, m.RxBuf4.Text.Contains(sent) AndAlso Not clsGlobal.Transmitting)
+                       End Function)
+            Assert.Equal(sent <> "", started)
+            Assert.Equal(sent, m.RxBuf4.Text.Replace(Chr(3), ""))
+            Assert.False(clsGlobal.Transmitting)
+        Finally
+            Finish(m)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MacroEditorOkKeepsTheMacroAcrossAReload()
+        Dim m As Main = StartMain()
+        Dim t As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim ed As MacroEditor = Application.OpenForms.OfType(Of MacroEditor).FirstOrDefault
+                               If ed Is Nothing OrElse Not ed.Visible Then Exit Sub
+                               t.Stop()
+                               Assert.Equal("CQ", ed.ButtonText)
+                               ed.ButtonText = "Hello"
+                               ed.MacroText = "<TX>Hello de <MYCALL><RX>"
+                               ed.AcceptButton.PerformClick()
+                           End Sub
+        Try
+            t.Start()
+            CallPrivate(m, "btnMacro0_MouseUp", m.btnMacro0, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+            Assert.Equal("Hello", m.btnMacro0.Text)
+            clsGlobal.MySettings = New tsetting
+            clsGlobal.MySettings.Read(clsGlobal.UserDir)
+            Assert.Equal("Hello", clsGlobal.MySettings.MacroId(0))
+            Assert.Equal("<TX>Hello de <MYCALL><RX>", clsGlobal.MySettings.MacroText(0))
+        Finally
+            t.Dispose()
+            Finish(m)
+        End Try
+    End Sub
+End Class
