@@ -156,6 +156,7 @@ Partial Public Class Main
         CatchBuffer(channel).Text = s
         CatchQueue.Enqueue(DateTime.UtcNow.ToString("s") + " - " + s + " : " + rxfreq.ToString + " Hz" + vbCrLf)
         SendToLiveX(s, 0, CInt(FreqBuffer(channel).Text), imd(channel))
+        UpdateCatchList(s)
       ElseIf CheckPartial(s) Then
         CatchBuffer(channel).Text = s
         PartialQueue.Enqueue(DateTime.UtcNow.ToString("s") + " - " + s + " : " + rxfreq.ToString + " Hz" + vbCrLf)

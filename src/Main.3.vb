@@ -74,6 +74,8 @@ Partial Public Class Main
         'Load Caching
         Dim tfname As String = clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\LivexCache"
         clsGlobal.CatchCache = clsGlobal.LoadArrayList(tfname)
+        clsGlobal.CatchListFileName = clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\SummaryList" & Date.UtcNow.ToString("MMMddyyyy") & ".bin"
+        clsGlobal.LoadCatchList(clsGlobal.CatchListFileName)
 
         DLLVersion = "PSKCORE Version " & pskcoreLib.fnGetDLLVersion().ToString
 

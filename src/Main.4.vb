@@ -568,8 +568,8 @@ Partial Public Class Main
     Private Sub FragmentsToolStripMenuItem_Click(sender As Object, e As EventArgs) _
                                 Handles FragmentsToolStripMenuItem.Click
         Using form As Viewer = New Viewer
-            If System.IO.File.Exists(clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\Partiallist") Then
-                form.lines = System.IO.File.ReadAllLines(clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\Partiallist")
+            If System.IO.File.Exists(clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\PartialList") Then
+                form.lines = System.IO.File.ReadAllLines(clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\PartialList")
                 Array.Reverse(form.lines)
                 form.TextBox1.Lines = form.lines
             End If

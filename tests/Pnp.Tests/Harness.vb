@@ -87,6 +87,8 @@ Public Module Harness
         m.ParagraphMarkersToolStripMenuItem.Checked = clsGlobal.MySettings.ParaMarks
         Directory.CreateDirectory(clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName)
         clsGlobal.CatchCache = clsGlobal.LoadArrayList(clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\LivexCache")
+        clsGlobal.CatchListFileName = clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\SummaryList" & Date.UtcNow.ToString("MMMddyyyy") & ".bin"
+        clsGlobal.LoadCatchList(clsGlobal.CatchListFileName)
         SetPrivate(m, "DLLVersion", "PSKCORE Version " & pskcoreLib.fnGetDLLVersion().ToString)
         m.lblVersion.Text = GetPrivate(m, "DLLVersion")
         m.stlblVersion.Text = "PNP Version " & Application.ProductVersion
