@@ -5,8 +5,11 @@
  *   MSG_DATARDY (2024) every 100 ms;
  *   MSG_PSKCHARRDY (2025) with each queued TX character and lParam -1 (the TX echo) while sending;
  *   MSG_STATUSCHANGE (2026) 1 when TX starts and 0 when it ends: after fnStopTX once the queue
- *   has stayed empty for a short postamble, at once on fnAbortTX.
- * The FFT is silence except a peak at the TX frequency while sending. Messages go through the
+ *   has stayed empty for a short postamble, at once on fnAbortTX;
+ *   MSG_IMDRDY (2027) every second with the IMD and channel of each channel whose signal level
+ *   reaches its squelch threshold.
+ * The FFT is silence except a peak at the TX frequency while sending; a channel's signal level
+ * (0 to 100) is that spectrum at its RX frequency. Messages go through the
  * user32 stand-in's PostMessageA (libuser32.so beside this library).
  */
 #define _GNU_SOURCE
@@ -18,8 +21,14 @@
 #define MSG_DATARDY 2024
 #define MSG_PSKCHARRDY 2025
 #define MSG_STATUSCHANGE 2026
+#define MSG_IMDRDY 2027
 #define QSIZE 8192
 #define POSTAMBLE_TICKS 6
+#define IMD_TICKS 20
+#define FLOOR 8
+#define PEAK 250
+/* The tone is clean: its intermodulation products lie in the floor, 8 against 250 is -30 dB. */
+#define TONE_IMD -30
 
 static int (*post)(int, int, int, int);
 static pthread_mutex_t lock = PTHREAD_MUTEX_INITIALIZER;
@@ -35,6 +44,29 @@ static void post_msg(int msg, int wparam, int lparam)
 {
     if (post && hwnd)
         post(hwnd, msg, wparam, lparam);
+}
+
+/* The FFT bin of the TX tone while sending, else -2 (no bin). */
+static int tx_bin(void)
+{
+    int bin = -2;
+    pthread_mutex_lock(&lock);
+    if (transmitting)
+        bin = (int)(txfreq / 3.90625);
+    pthread_mutex_unlock(&lock);
+    return bin;
+}
+
+static int spectrum(int i, int peak)
+{
+    return (i >= peak - 1 && i <= peak + 1) ? PEAK : FLOOR;
+}
+
+int fnGetSignalLevel(int ch)
+{
+    if (ch < 0 || ch >= 9)
+        return 0;
+    return spectrum((int)(rxfreq[ch] / 3.90625), tx_bin()) * 100 / 255;
 }
 
 static void load_user32(void)
@@ -54,6 +86,7 @@ static void load_user32(void)
 
 static void *run(void *arg)
 {
+    int ticks = 0, x;
     (void)arg;
     while (running) {
         int ch = -1, ended = 0;
@@ -74,6 +107,10 @@ static void *run(void *arg)
         if (ended)
             post_msg(MSG_STATUSCHANGE, 0, 0);
         post_msg(MSG_DATARDY, 0, 0);
+        if (++ticks % IMD_TICKS == 0)
+            for (x = 0; x < 9; x++)
+                if (fnGetSignalLevel(x) >= squelch[x])
+                    post_msg(MSG_IMDRDY, TONE_IMD, x);
         usleep(50000);
     }
     return 0;
@@ -84,6 +121,9 @@ int fnStartSoundCard(int h, int cardin, int cardout, int channels)
     (void)cardin; (void)cardout; (void)channels;
     load_user32();
     hwnd = h;
+    /* The first buffer is ready at once, posted from the caller's thread (so the user32 stand-in
+     * knows the caller's application domain before this library's thread posts). */
+    post_msg(MSG_DATARDY, 0, 0);
     if (!running) {
         running = 1;
         pthread_create(&worker, 0, run, 0);
@@ -104,18 +144,13 @@ int fnGetDLLVersion(void) { return 100; }
 
 int fnGetFFTData(int *data, int start, int end)
 {
-    int i, peak = -1;
-    pthread_mutex_lock(&lock);
-    if (transmitting)
-        peak = (int)(txfreq / 3.90625);
-    pthread_mutex_unlock(&lock);
+    int i, peak = tx_bin();
     for (i = start; i <= end; i++)
-        data[i - start] = (i >= peak - 1 && i <= peak + 1) ? 250 : 8;
+        data[i - start] = spectrum(i, peak);
     return 0;
 }
 
 int fnGetRXFrequency(int ch) { return (ch >= 0 && ch < 9) ? rxfreq[ch] : 0; }
-int fnGetSignalLevel(int ch) { (void)ch; return 0; }
 
 void fnSetRXFrequency(int freq, int range, int ch)
 {

@@ -2,11 +2,14 @@
  * Stand-in for user32.dll's PostMessageA, which Mono on Linux does not have.
  * Built as libuser32.so beside Pnp.exe. It posts the message into Mono's Windows Forms queue by
  * calling System.Windows.Forms.XplatUI.PostMessage through the Mono runtime's exported API, so
- * the window's WndProc receives it on the UI thread as on Windows.
+ * the window's WndProc receives it on the UI thread as on Windows. A call from a managed thread
+ * names the application domain the windows live in; a native thread (the modem stand-in's) posts
+ * into the domain last named, or the root domain before any.
  */
 #include <stdint.h>
 
 extern void *mono_get_root_domain(void);
+extern void *mono_domain_get(void);
 extern void *mono_thread_attach(void *domain);
 extern void *mono_image_loaded(const char *name);
 extern void *mono_class_from_name(void *image, const char *name_space, const char *name);
@@ -16,13 +19,15 @@ extern void *mono_object_unbox(void *obj);
 
 int PostMessageA(int hwnd, int msg, int wparam, int lparam)
 {
-    static void *method;
+    static void *method, *domain;
     intptr_t h = hwnd, w = wparam, l = lparam;
     int m = msg;
     void *args[4] = { &h, &m, &w, &l };
     void *exc = 0, *ret;
 
-    mono_thread_attach(mono_get_root_domain());
+    if (mono_domain_get())
+        domain = mono_domain_get();
+    mono_thread_attach(domain ? domain : mono_get_root_domain());
     if (!method) {
         void *image = mono_image_loaded("System.Windows.Forms");
         void *klass = image ? mono_class_from_name(image, "System.Windows.Forms", "XplatUI") : 0;
