@@ -2,7 +2,7 @@
  * Stand-in for the sound card PSK modem DLL (pskcoreLib in the program). There is no sound card
  * or modem here: this keeps what it is told (RX frequency, squelch and mode per channel, TX
  * frequency, CW ID, COM port), and from fnStartSoundCard on a thread posts to the given window:
- *   MSG_DATARDY (2024) every 100 ms;
+ *   MSG_DATARDY (2024) every 50 ms;
  *   MSG_PSKCHARRDY (2025) with each queued TX character and lParam -1 (the TX echo) while sending;
  *   MSG_STATUSCHANGE (2026) 1 when TX starts and 0 when it ends: after fnStopTX once the queue
  *   has stayed empty for a short postamble, at once on fnAbortTX;
