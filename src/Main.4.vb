@@ -304,7 +304,6 @@ Partial Public Class Main
         clsGlobal.PSK_MODE = mi.Tag
         pskcoreLib.fnSetRXPSKMode(clsGlobal.PSK_MODE, 0)
         mi.Checked = True
-        mi.Dispose()
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnClear.Click
@@ -383,6 +382,7 @@ Partial Public Class Main
                     xfreq = clsGlobal.MySettings.Channels(channel) + 50
                     If dcd(channel) Then
                         channel = channel - 4            '//Check next Channel
+                        xfreq = clsGlobal.MySettings.Channels(channel) + 50
                         If dcd(channel) Then             '//If all full the exit
                             TXCountDown = clsGlobal.MySettings.BusyDelay * 60
                             Exit Sub                     '//All Busy, so skip Xmission

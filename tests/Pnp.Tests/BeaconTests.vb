@@ -21,7 +21,8 @@ Public Class BeaconTests
             Assert.Matches("^N0CALL>hk:\[fn42aa\]PHG5130/\^[0-9A-F]{4}$", line)
             Assert.True(clsGlobal.CRCCheck(line))
             Assert.Equal(line, m.catch4.Text)
-            Assert.Contains(CInt(GetPrivate(m, "TXCountDown")), {570, 600, 630})
+            ' Restarted at 3600 / 6 plus -30, 0 or +30, less the seconds the payload took.
+            Assert.InRange(CInt(GetPrivate(m, "TXCountDown")), 560, 630)
         Finally
             Finish(m)
         End Try
@@ -131,6 +132,34 @@ Public Class BeaconTests
             Assert.Equal("<TX>Hello de <MYCALL><RX>", clsGlobal.MySettings.MacroText(0))
         Finally
             t.Dispose()
+            Finish(m)
+        End Try
+    End Sub
+    <Fact>
+    Public Sub QsoButtonSwapsLayoutsAndModeMenuKeepsItsItems()
+        Dim m As Main = StartMain()
+        Try
+            m.btnQSO.PerformClick()
+            Assert.False(clsGlobal.Enablepropnet)
+            Assert.True(m.Panel7.Visible)
+            Assert.False(m.layout2.Visible)
+            Assert.Equal("Auto ID Mode (F4)", m.btnQSO.Text)
+            m.btnTX.PerformClick()
+            Assert.True(Pump(2000, Function() clsGlobal.Transmitting))
+            m.btnRX.PerformClick()
+            Assert.True(Pump(2000, Function() Not clsGlobal.Transmitting))
+            m.PSK63ToolStripMenuItem.PerformClick()
+            Assert.Equal(8, clsGlobal.PSK_MODE)
+            Assert.True(m.PSK63ToolStripMenuItem.Checked)
+            m.btnQSO.PerformClick()
+            Assert.True(clsGlobal.Enablepropnet)
+            Assert.True(m.layout2.Visible)
+            Assert.Equal("QSO Mode (F4)", m.btnQSO.Text)
+            Assert.Equal(0, clsGlobal.PSK_MODE)
+            Assert.Equal(6, m.ModeToolStripMenuItem.DropDownItems.Count)
+            ' The return to auto ID sends an ID at once.
+            Assert.True(CType(GetPrivate(m, "PreambleTimer"), Timer).Enabled)
+        Finally
             Finish(m)
         End Try
     End Sub
