@@ -28,6 +28,18 @@ Public Class BeaconTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub FirstIdGoesOutAfterTheSelfIdDelay()
+        Dim m As Main = StartMain("SelfDelay=1")
+        Try
+            Assert.False(CType(GetPrivate(m, "PreambleTimer"), Timer).Enabled)
+            Assert.True(Pump(3000, Function() CType(GetPrivate(m, "PreambleTimer"), Timer).Enabled))
+            Assert.False(m.tmrFirstRun.Enabled)
+        Finally
+            Finish(m)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The TX frequency 1500 lies in channel 4 (channels 100 Hz wide from 1050); busy channels
     ''' move the beacon to another channel's centre, or skip it for BusyDelay minutes.
@@ -148,6 +160,11 @@ Public Class BeaconTests
             Assert.True(Pump(2000, Function() clsGlobal.Transmitting))
             m.btnRX.PerformClick()
             Assert.True(Pump(2000, Function() Not clsGlobal.Transmitting))
+            m.RxBuf.Text = "rx"
+            m.TXBuf.Text = "tx"
+            m.ClearRXBufferToolStripMenuItem.PerformClick()
+            m.ClearTXBufferToolStripMenuItem.PerformClick()
+            Assert.Equal("", m.RxBuf.Text & m.TXBuf.Text)
             m.PSK63ToolStripMenuItem.PerformClick()
             Assert.Equal(8, clsGlobal.PSK_MODE)
             Assert.True(m.PSK63ToolStripMenuItem.Checked)
