@@ -2,6 +2,7 @@
 ''' The serial port whose RTS/DTR lines the alerter raises.
 ''' </summary>
 Public Class PTTPort
+    Inherits System.IO.Ports.SerialPort
 End Class
 
 ''' <summary>
