@@ -120,8 +120,10 @@ Public Class RobotTests
         Using c As New config
             c.Show()
             CallPrivate(c, "LoadRobotPage")
+            c.TabControl1.SelectedTab = c.TabPageRobot
             c.rbMycall3.PerformClick()
             c.rbDxcall3.PerformClick()
+            c.TabControl1.SelectedTab = c.TabPageAlert
             c.rbSpeaker.PerformClick()
             c.txtTXDelay.Text = "9000"
             c.txtRobotPreamble.Text = "QRV" & ChrW(233) & vbCrLf & "ROBOT"
