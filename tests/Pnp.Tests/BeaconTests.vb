@@ -109,10 +109,10 @@ Public Class BeaconTests
         Try
             Dim started As Boolean = False
             CallPrivate(m, "btnMacro0_MouseUp", m.btnMacro0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-            Pump(8000, Function()
-                           started = started Or clsGlobal.Transmitting
-                           Return If(sent = "", False, m.RxBuf4.Text.Contains(sent) AndAlso Not clsGlobal.Transmitting)
-                       End Function)
+            Pump(If(sent = "", 1000, 8000), Function()
+                                                started = started Or clsGlobal.Transmitting
+                                                Return sent <> "" AndAlso m.RxBuf4.Text.Contains(sent) AndAlso Not clsGlobal.Transmitting
+                                            End Function)
             Assert.Equal(sent <> "", started)
             Assert.Equal(sent, m.RxBuf4.Text.Replace(Chr(3), ""))
             Assert.False(clsGlobal.Transmitting)
@@ -125,11 +125,12 @@ Public Class BeaconTests
     Public Sub MacroEditorOkKeepsTheMacroAcrossAReload()
         Dim m As Main = StartMain()
         Dim t As New Windows.Forms.Timer With {.Interval = 50}
+        Dim shown As String = Nothing
         AddHandler t.Tick, Sub()
                                Dim ed As MacroEditor = Application.OpenForms.OfType(Of MacroEditor).FirstOrDefault
                                If ed Is Nothing OrElse Not ed.Visible Then Exit Sub
                                t.Stop()
-                               Assert.Equal("CQ", ed.ButtonText)
+                               shown = ed.ButtonText
                                ed.ButtonText = "Hello"
                                ed.MacroText = "<TX>Hello de <MYCALL><RX>"
                                ed.AcceptButton.PerformClick()
@@ -137,6 +138,7 @@ Public Class BeaconTests
         Try
             t.Start()
             CallPrivate(m, "btnMacro0_MouseUp", m.btnMacro0, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+            Assert.Equal("CQ", shown)
             Assert.Equal("Hello", m.btnMacro0.Text)
             clsGlobal.MySettings = New tsetting
             clsGlobal.MySettings.Read(clsGlobal.UserDir)
@@ -147,6 +149,7 @@ Public Class BeaconTests
             Finish(m)
         End Try
     End Sub
+
     <Fact>
     Public Sub QsoButtonSwapsLayoutsAndModeMenuKeepsItsItems()
         Dim m As Main = StartMain()
