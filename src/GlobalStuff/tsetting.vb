@@ -24,6 +24,8 @@ Public Structure tsetting
     Public port1, port2, port3 As Integer
     Public PTTPortName, PalFile, RadioClientCmdr, RadioClientHrd As String
     Public PalPF As Single
+    Public AnchorFreqs As String
+    Public FFTLog As Boolean
     Public Top, Left, Width, Height As Integer
     Public ConfigFileName, UserConfigFileName, FileNameConfig As String
     Private fScanType As Integer
@@ -57,6 +59,7 @@ Public Structure tsetting
         FileNameConfig = dir & ConfigFileName & ".cfg"
         ReDim Channels(10), Squelch(9), MacroText(29), MacroId(29)
         Sync(ReadFile(), True)
+        clsGlobal.SetAnchorFreqs(AnchorFreqs)
         Top = CInt(GetSetting("PNP", "Main", "Top", "100"))
         Left = CInt(GetSetting("PNP", "Main", "Left", "100"))
         Width = CInt(GetSetting("PNP", "Main", "Width", "900"))
@@ -161,6 +164,8 @@ Public Structure tsetting
         Item(d, reading, "RadioClientCmdr", RadioClientCmdr, "")
         Item(d, reading, "RadioClientHrd", RadioClientHrd, "")
         Item(d, reading, "ScanType", fScanType, 0)
+        Item(d, reading, "AnchorFreqs", AnchorFreqs, clsGlobal.GetAnchorFreqs)
+        Item(d, reading, "FFTLog", FFTLog, True)
         For x = 0 To Squelch.Length - 1
             Item(d, reading, "Squelch" & x, Squelch(x), 20)
         Next
