@@ -93,6 +93,7 @@ Partial Public Class Main
         FreqBuffer = New Label() {freq0, freq1, freq2, freq3, freq4, freq5, freq6, freq7, freq8}
         RXBuffer = New TextBox() {RxBuf0, RxBuf1, RxBuf2, RxBuf3, RxBuf4, RxBuf5, RxBuf6, RxBuf7, RxBuf8}
         MMLevel = New Panel() {smeter0, smeter1, smeter2, smeter3, smeter4, smeter5, smeter6, smeter7, smeter8, smeter9}
+        ShowMeters = ShowLevelMetersToolStripMenuItem.Checked
         MacroButtons = New Button() {btnMacro0, btnMacro1, btnMacro2, btnMacro3, btnMacro4, btnMacro5, btnMacro6, btnMacro7, btnMacro8, btnMacro9}
         ' dcd covers channel+2 of the top channel, which SendBeacon's busy search reads.
         ReDim fft(1023), imd(8), dcd(10), FreqArray(9), SigArray(9)

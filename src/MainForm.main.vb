@@ -58,12 +58,20 @@ Partial Public Class Main
         If clsGlobal.Enablepropnet And Not clsGlobal.Transmitting Then SendBeacon()
     End Sub
 
+    ''' <summary>
+    ''' The background colour of the form and of the channel area (set apart in the designer).
+    ''' </summary>
     Private Sub ChangeColors(ByVal clr As Color)
         Me.BackColor = clr
+        layout2.BackColor = clr
     End Sub
 
+    ''' <summary>
+    ''' height is the waterfall's own; the display panel also holds the scale row and its border.
+    ''' </summary>
     Private Sub SetWaterfallHeight(ByVal height As Integer)
-        pnlDisplay.Height = height
+        TableLayoutPanel5.RowStyles(1).Height = height
+        pnlDisplay.Height = height + TableLayoutPanel5.RowStyles(0).Height + pnlDisplay.Height - pnlDisplay.ClientSize.Height
     End Sub
 
     ''' <summary>
