@@ -7,12 +7,22 @@
 #include <stdint.h>
 
 extern void *mono_get_root_domain(void);
+extern void *mono_domain_get(void);
 extern void *mono_thread_attach(void *domain);
 extern void *mono_image_loaded(const char *name);
 extern void *mono_class_from_name(void *image, const char *name_space, const char *name);
 extern void *mono_class_get_method_from_name(void *klass, const char *name, int param_count);
 extern void *mono_runtime_invoke(void *method, void *obj, void **params, void **exc);
 extern void *mono_object_unbox(void *obj);
+
+/* The application domain of the thread that loads this library (the program's, also when a test
+ * runner hosts it in a domain of its own); threads the runtime does not know join it. */
+static void *domain;
+
+__attribute__((constructor)) static void remember_domain(void)
+{
+    domain = mono_domain_get();
+}
 
 int PostMessageA(int hwnd, int msg, int wparam, int lparam)
 {
@@ -22,7 +32,8 @@ int PostMessageA(int hwnd, int msg, int wparam, int lparam)
     void *args[4] = { &h, &m, &w, &l };
     void *exc = 0, *ret;
 
-    mono_thread_attach(mono_get_root_domain());
+    if (!mono_domain_get())
+        mono_thread_attach(domain ? domain : mono_get_root_domain());
     if (!method) {
         void *image = mono_image_loaded("System.Windows.Forms");
         void *klass = image ? mono_class_from_name(image, "System.Windows.Forms", "XplatUI") : 0;
