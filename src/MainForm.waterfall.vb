@@ -27,8 +27,9 @@ Partial Public Class Main
     ''' </summary>
     Private Sub wftimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wftimer.Tick
         If Not appenabled Or wfDrawing Or Not pnlDisplay.Visible Then Exit Sub
-        Dim w As Integer = waterfall.ClientSize.Width
-        Dim h As Integer = waterfall.ClientSize.Height
+        ' The picture box sizes itself to its image, so the image takes the size of its table cell.
+        Dim w As Integer = TableLayoutPanel5.GetColumnWidths()(0)
+        Dim h As Integer = TableLayoutPanel5.GetRowHeights()(1)
         If w < 1 Or h < 1 Then Exit Sub
         wfDrawing = True
         Dim old As Image = waterfall.Image

@@ -70,6 +70,19 @@ Public Class WaterfallTests
     End Sub
 
     <Fact>
+    Public Sub WaterfallShowsTheTXToneWhileTransmitting()
+        Dim m As Main = StartMain()
+        Try
+            pskcoreLib.fnStartTX(0)
+            pskcoreLib.fnSendTXString("CQ CQ de N0CALL ")
+            Assert.True(Pump(3000, Function() m.waterfall.Image IsNot Nothing AndAlso CType(m.waterfall.Image, Bitmap).GetPixel(m.waterfall.Image.Width \ 2, 5).ToArgb = clsGlobal.WaterPalette(250).ToArgb))
+            Assert.Equal(clsGlobal.WaterPalette(8).ToArgb, CType(m.waterfall.Image, Bitmap).GetPixel(m.waterfall.Image.Width \ 4, 5).ToArgb)
+        Finally
+            StopMain(m)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RightClickSwitchesTheWaterfallToTheSpectrum()
         Dim m As Main = StartMain()
         Try
