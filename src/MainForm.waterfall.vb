@@ -4,8 +4,6 @@ Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
 #Region "Waterfall and scale"
-    Private MarqueePos As Integer
-
     ''' <summary>
     ''' The strongest FFT bin under pixel x of a box w pixels wide spanning 0 to wfBandWidth Hz
     ''' (the same map waterfall_MouseUp uses), as a palette index 0 to 255.
@@ -30,7 +28,7 @@ Partial Public Class Main
         ' The picture box sizes itself to its image, so the image takes the size of its table cell.
         Dim w As Integer = TableLayoutPanel5.GetColumnWidths()(0)
         Dim h As Integer = TableLayoutPanel5.GetRowHeights()(1)
-        If w < 1 Or h < 1 Then Exit Sub
+        If w < 2 Or h < 2 Then Exit Sub
         wfDrawing = True
         Dim old As Image = waterfall.Image
         Dim bmp As New Bitmap(w, h)
@@ -152,6 +150,8 @@ Partial Public Class Main
 #End Region
 
 #Region "Display options"
+    Private MarqueePos As Integer
+
     Private Sub ChangeBackgroudnColorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeBackgroudnColorToolStripMenuItem.Click
         If ColorDialog1.ShowDialog() = DialogResult.OK Then
             ChangeColors(ColorDialog1.Color)
