@@ -36,74 +36,43 @@ Public Class Robot
     Public Sub New(ByVal filename As String)
         fFileName = filename
         LogFileName = Path.GetDirectoryName(filename) & "\RobotLog.txt"
-        Sync(ReadFile(), True)
+        Sync(tsetting.ReadKeys(fFileName), True)
     End Sub
-
-    Private Function ReadFile() As Dictionary(Of String, String)
-        Dim d As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-        If File.Exists(fFileName) Then
-            For Each l As String In File.ReadAllLines(fFileName)
-                Dim i As Integer = l.IndexOf("=")
-                If i > 0 Then d(l.Substring(0, i)) = l.Substring(i + 1)
-            Next
-        End If
-        Return d
-    End Function
 
     ''' <summary>
     ''' Writes the robot's keys into the settings file, keeping every other key there.
     ''' </summary>
     Public Sub Save()
-        Dim d As Dictionary(Of String, String) = ReadFile()
+        Dim d As Dictionary(Of String, String) = tsetting.ReadKeys(fFileName)
         Sync(d, False)
-        Directory.CreateDirectory(Path.GetDirectoryName(fFileName))
-        Dim lines As New List(Of String)
-        For Each kv As KeyValuePair(Of String, String) In d
-            lines.Add(kv.Key & "=" & kv.Value)
-        Next
-        File.WriteAllLines(fFileName, lines.ToArray)
+        tsetting.WriteKeys(fFileName, d)
     End Sub
 
     ''' <summary>
     ''' One list of keys and defaults for both ways. Line breaks of the texts are kept as &lt;LF&gt;.
     ''' </summary>
     Private Sub Sync(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean)
-        Item(d, reading, "RobotEnable", Enable, False)
-        Item(d, reading, "RobotPreamble", Preamble, DefaultPreamble)
-        Item(d, reading, "RobotMycall", MyCallCount, 1)
-        Item(d, reading, "RobotDxCall", DxCallCount, 2)
-        Item(d, reading, "RobotQRU", QRUPeriod, 10)
-        Item(d, reading, "RobotTXDelay", TXDelay, 1500)
-        Item(d, reading, "RobotReply", ReplyText, DefaultReply)
-        Item(d, reading, "RobotShowDebug", ShowDebug, False)
-        Item(d, reading, "AlertType", AlertType, 0)
-        Item(d, reading, "AlertWaveFile", AlertWaveFile, "")
-        Item(d, reading, "AlertComPort", AlertComPort, "COM1")
-        Item(d, reading, "AlertRTS", AlertRTS, True)
-        Item(d, reading, "AlertDTR", AlertDTR, False)
+        tsetting.Item(d, reading, "RobotEnable", Enable, False)
+        Text(d, reading, "RobotPreamble", Preamble, DefaultPreamble)
+        tsetting.Item(d, reading, "RobotMycall", MyCallCount, 1)
+        tsetting.Item(d, reading, "RobotDxCall", DxCallCount, 2)
+        tsetting.Item(d, reading, "RobotQRU", QRUPeriod, 10)
+        tsetting.Item(d, reading, "RobotTXDelay", TXDelay, 1500)
+        Text(d, reading, "RobotReply", ReplyText, DefaultReply)
+        tsetting.Item(d, reading, "RobotShowDebug", ShowDebug, False)
+        tsetting.Item(d, reading, "AlertType", AlertType, 0)
+        Text(d, reading, "AlertWaveFile", AlertWaveFile, "")
+        Text(d, reading, "AlertComPort", AlertComPort, "COM1")
+        tsetting.Item(d, reading, "AlertRTS", AlertRTS, True)
+        tsetting.Item(d, reading, "AlertDTR", AlertDTR, False)
     End Sub
 
-    Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As String, ByVal def As String)
-        If Not reading Then
-            d(key) = value.Replace(vbCrLf, "<LF>")
-        ElseIf d.ContainsKey(key) Then
-            value = d(key).Replace("<LF>", vbCrLf)
-        Else
-            value = def.Replace("<LF>", vbCrLf)
-        End If
+    Private Shared Sub Text(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As String, ByVal def As String)
+        If Not reading Then value = value.Replace(vbCrLf, "<LF>")
+        tsetting.Item(d, reading, key, value, def)
+        value = value.Replace("<LF>", vbCrLf)
     End Sub
 
-    Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Integer, ByVal def As Integer)
-        Dim s As String = value.ToString
-        Item(d, reading, key, s, def.ToString)
-        value = CInt(s)
-    End Sub
-
-    Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Boolean, ByVal def As Boolean)
-        Dim s As String = value.ToString
-        Item(d, reading, key, s, def.ToString)
-        value = CBool(s)
-    End Sub
 #End Region
 
 #Region "Reply"

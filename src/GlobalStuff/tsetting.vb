@@ -58,7 +58,7 @@ Public Structure tsetting
         UserConfigFileName = ConfigFileName
         FileNameConfig = dir & ConfigFileName & ".cfg"
         ReDim Channels(10), Squelch(9), MacroText(29), MacroId(29)
-        Sync(ReadFile(), True)
+        Sync(ReadKeys(FileNameConfig), True)
         clsGlobal.SetAnchorFreqs(AnchorFreqs)
         Top = CInt(GetSetting("PNP", "Main", "Top", "100"))
         Left = CInt(GetSetting("PNP", "Main", "Left", "100"))
@@ -67,12 +67,13 @@ Public Structure tsetting
     End Sub
 
     ''' <summary>
-    ''' The key=value lines of FileNameConfig; other parts of the program keep their own keys there.
+    ''' The key=value lines of a settings file; other parts of the program (the robot) keep their
+    ''' own keys in the same file.
     ''' </summary>
-    Private Function ReadFile() As Dictionary(Of String, String)
+    Friend Shared Function ReadKeys(ByVal filename As String) As Dictionary(Of String, String)
         Dim d As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-        If File.Exists(FileNameConfig) Then
-            For Each l As String In File.ReadAllLines(FileNameConfig)
+        If File.Exists(filename) Then
+            For Each l As String In File.ReadAllLines(filename)
                 Dim i As Integer = l.IndexOf("=")
                 If i > 0 Then d(l.Substring(0, i)) = l.Substring(i + 1)
             Next
@@ -81,17 +82,24 @@ Public Structure tsetting
     End Function
 
     ''' <summary>
-    ''' Writes every setting to FileNameConfig, creating its folder when needed.
+    ''' Writes the keys to a settings file, creating its folder when needed.
     ''' </summary>
-    Public Sub Write()
-        Dim d As Dictionary(Of String, String) = ReadFile()
-        Sync(d, False)
-        Directory.CreateDirectory(Path.GetDirectoryName(FileNameConfig))
+    Friend Shared Sub WriteKeys(ByVal filename As String, ByVal d As Dictionary(Of String, String))
+        Directory.CreateDirectory(Path.GetDirectoryName(filename))
         Dim lines As New List(Of String)
         For Each kv As KeyValuePair(Of String, String) In d
             lines.Add(kv.Key & "=" & kv.Value)
         Next
-        File.WriteAllLines(FileNameConfig, lines.ToArray)
+        File.WriteAllLines(filename, lines.ToArray)
+    End Sub
+
+    ''' <summary>
+    ''' Writes every setting to FileNameConfig, keeping the keys of the file it does not know.
+    ''' </summary>
+    Public Sub Write()
+        Dim d As Dictionary(Of String, String) = ReadKeys(FileNameConfig)
+        Sync(d, False)
+        WriteKeys(FileNameConfig, d)
     End Sub
 
     ''' <summary>
@@ -210,7 +218,7 @@ Public Structure tsetting
         "QRT", "<LF>73 de <MYCALL> QRT<LF><RXCLEAR>", _
         "RX", "<RX>"}
 
-    Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As String, ByVal def As String)
+    Friend Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As String, ByVal def As String)
         If Not reading Then
             d(key) = value
         ElseIf d.ContainsKey(key) Then
@@ -220,19 +228,19 @@ Public Structure tsetting
         End If
     End Sub
 
-    Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Integer, ByVal def As Integer)
+    Friend Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Integer, ByVal def As Integer)
         Dim s As String = value.ToString
         Item(d, reading, key, s, def.ToString)
         value = CInt(s)
     End Sub
 
-    Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Single, ByVal def As Single)
+    Friend Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Single, ByVal def As Single)
         Dim s As String = value.ToString(Globalization.CultureInfo.InvariantCulture)
         Item(d, reading, key, s, def.ToString(Globalization.CultureInfo.InvariantCulture))
         value = Single.Parse(s, Globalization.CultureInfo.InvariantCulture)
     End Sub
 
-    Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Boolean, ByVal def As Boolean)
+    Friend Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Boolean, ByVal def As Boolean)
         Dim s As String = value.ToString
         Item(d, reading, key, s, def.ToString)
         value = CBool(s)
