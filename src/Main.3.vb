@@ -74,6 +74,8 @@ Partial Public Class Main
         'Load Caching
         Dim tfname As String = clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\LivexCache"
         clsGlobal.CatchCache = clsGlobal.LoadArrayList(tfname)
+        clsGlobal.CatchListFileName = clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\SummaryList" & Date.UtcNow.ToString("MMMddyyyy") & ".bin"
+        clsGlobal.LoadCatchList(clsGlobal.CatchListFileName)
 
         DLLVersion = "PSKCORE Version " & pskcoreLib.fnGetDLLVersion().ToString
 
@@ -476,7 +478,7 @@ Partial Public Class Main
 
 
     End Sub
-    Private Sub DisablePropnetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisablePropnetToolStripMenuItem.Click
+    Private Sub DisablePropnetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisablePropnetToolStripMenuItem.Click, btnQSO.Click
         clsGlobal.Enablepropnet = Not clsGlobal.Enablepropnet
 
         PropNet_AutoID(clsGlobal.Enablepropnet)

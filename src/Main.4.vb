@@ -137,12 +137,12 @@ Partial Public Class Main
 
     '================================================================================
     Private Sub SwitchToTXToolStripMenuItem_Click(ByVal sender As System.Object, _
-                         ByVal e As System.EventArgs) Handles SwitchToTXToolStripMenuItem.Click
+                         ByVal e As System.EventArgs) Handles SwitchToTXToolStripMenuItem.Click, btnTX.Click
         clsGlobal.TXRX(True, clsGlobal.MySettings.TXFreq)
     End Sub
 
     Private Sub SwitchToRXToolStripMenuItem_Click(ByVal sender As System.Object, _
-                         ByVal e As System.EventArgs) Handles SwitchToRXToolStripMenuItem.Click
+                         ByVal e As System.EventArgs) Handles SwitchToRXToolStripMenuItem.Click, btnRX.Click
         clsGlobal.TXRX(False, clsGlobal.MySettings.TXFreq)
     End Sub
 
@@ -170,7 +170,7 @@ Partial Public Class Main
 
     '================================================================================
     Private Sub TXPropnetIDToolStripMenuItem_Click(ByVal sender As System.Object, _
-                              ByVal e As System.EventArgs) Handles mnuTXPropNetID.Click
+                              ByVal e As System.EventArgs) Handles mnuTXPropNetID.Click, btnID.Click
         SendBeacon()
     End Sub
 
@@ -304,7 +304,6 @@ Partial Public Class Main
         clsGlobal.PSK_MODE = mi.Tag
         pskcoreLib.fnSetRXPSKMode(clsGlobal.PSK_MODE, 0)
         mi.Checked = True
-        mi.Dispose()
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnClear.Click
@@ -383,6 +382,7 @@ Partial Public Class Main
                     xfreq = clsGlobal.MySettings.Channels(channel) + 50
                     If dcd(channel) Then
                         channel = channel - 4            '//Check next Channel
+                        xfreq = clsGlobal.MySettings.Channels(channel) + 50
                         If dcd(channel) Then             '//If all full the exit
                             TXCountDown = clsGlobal.MySettings.BusyDelay * 60
                             Exit Sub                     '//All Busy, so skip Xmission
@@ -568,8 +568,8 @@ Partial Public Class Main
     Private Sub FragmentsToolStripMenuItem_Click(sender As Object, e As EventArgs) _
                                 Handles FragmentsToolStripMenuItem.Click
         Using form As Viewer = New Viewer
-            If System.IO.File.Exists(clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\Partiallist") Then
-                form.lines = System.IO.File.ReadAllLines(clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\Partiallist")
+            If System.IO.File.Exists(clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\PartialList") Then
+                form.lines = System.IO.File.ReadAllLines(clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\PartialList")
                 Array.Reverse(form.lines)
                 form.TextBox1.Lines = form.lines
             End If

@@ -47,6 +47,10 @@ Partial Public Class Main
 #End Region
 
 #Region "Modes and display"
+    ''' <summary>
+    ''' RX only mode: SendBeacon sends nothing, Timer2's countdown stops and the status line shows
+    ''' an Auto ID rate of 0.
+    ''' </summary>
     Private Sub SetLurkerMode(ByVal state As Boolean)
         clsGlobal.MySettings.LurkerMode = state
         LurkerModeToolStripMenuItem.Checked = state
@@ -54,16 +58,28 @@ Partial Public Class Main
         DoPnpStatus()
     End Sub
 
+    ''' <summary>
+    ''' Sends an ID now (first run, the hourly self ID, the selfid menu and the return to auto ID
+    ''' mode); only in auto ID mode and not over a transmission already going.
+    ''' </summary>
     Private Sub SelfId() Handles SelfIdTimer.Elapsed
-        If clsGlobal.Enablepropnet And Not clsGlobal.Transmitting Then SendBeacon()
+        If appenabled And clsGlobal.Enablepropnet And Not clsGlobal.Transmitting Then SendBeacon()
     End Sub
 
+    ''' <summary>
+    ''' The background colour of the form and of the channel area (set apart in the designer).
+    ''' </summary>
     Private Sub ChangeColors(ByVal clr As Color)
         Me.BackColor = clr
+        layout2.BackColor = clr
     End Sub
 
+    ''' <summary>
+    ''' height is the waterfall's own; the display panel also holds the scale row and its border.
+    ''' </summary>
     Private Sub SetWaterfallHeight(ByVal height As Integer)
-        pnlDisplay.Height = height
+        TableLayoutPanel5.RowStyles(1).Height = height
+        pnlDisplay.Height = height + TableLayoutPanel5.RowStyles(0).Height + pnlDisplay.Height - pnlDisplay.ClientSize.Height
     End Sub
 
     ''' <summary>

@@ -26,6 +26,8 @@ Public Structure tsetting
     Public port1, port2, port3 As Integer
     Public PTTPortName, PalFile, RadioClientCmdr, RadioClientHrd As String
     Public PalPF As Single
+    Public AnchorFreqs As String
+    Public FFTLog As Boolean
     Public Top, Left, Width, Height As Integer
     Public ConfigFileName, UserConfigFileName, FileNameConfig As String
     Private fScanType As Integer
@@ -58,7 +60,8 @@ Public Structure tsetting
         UserConfigFileName = ConfigFileName
         FileNameConfig = dir & ConfigFileName & ".cfg"
         ReDim Channels(10), Squelch(9), MacroText(29), MacroId(29)
-        Sync(ReadFile(), True)
+        Sync(ReadKeys(FileNameConfig), True)
+        clsGlobal.SetAnchorFreqs(AnchorFreqs)
         Top = CInt(GetSetting("PNP", "Main", "Top", "100"))
         Left = CInt(GetSetting("PNP", "Main", "Left", "100"))
         Width = CInt(GetSetting("PNP", "Main", "Width", "900"))
@@ -66,12 +69,13 @@ Public Structure tsetting
     End Sub
 
     ''' <summary>
-    ''' The key=value lines of FileNameConfig; other parts of the program keep their own keys there.
+    ''' The key=value lines of a settings file; other parts of the program (the robot) keep their
+    ''' own keys in the same file.
     ''' </summary>
-    Private Function ReadFile() As Dictionary(Of String, String)
+    Friend Shared Function ReadKeys(ByVal filename As String) As Dictionary(Of String, String)
         Dim d As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-        If File.Exists(FileNameConfig) Then
-            For Each l As String In File.ReadAllLines(FileNameConfig)
+        If File.Exists(filename) Then
+            For Each l As String In File.ReadAllLines(filename)
                 Dim i As Integer = l.IndexOf("=")
                 If i > 0 Then d(l.Substring(0, i)) = l.Substring(i + 1)
             Next
@@ -80,17 +84,24 @@ Public Structure tsetting
     End Function
 
     ''' <summary>
-    ''' Writes every setting to FileNameConfig, creating its folder when needed.
+    ''' Writes the keys to a settings file, creating its folder when needed.
     ''' </summary>
-    Public Sub Write()
-        Dim d As Dictionary(Of String, String) = ReadFile()
-        Sync(d, False)
-        Directory.CreateDirectory(Path.GetDirectoryName(FileNameConfig))
+    Friend Shared Sub WriteKeys(ByVal filename As String, ByVal d As Dictionary(Of String, String))
+        Directory.CreateDirectory(Path.GetDirectoryName(filename))
         Dim lines As New List(Of String)
         For Each kv As KeyValuePair(Of String, String) In d
             lines.Add(kv.Key & "=" & kv.Value)
         Next
-        File.WriteAllLines(FileNameConfig, lines.ToArray)
+        File.WriteAllLines(filename, lines.ToArray)
+    End Sub
+
+    ''' <summary>
+    ''' Writes every setting to FileNameConfig, keeping the keys of the file it does not know.
+    ''' </summary>
+    Public Sub Write()
+        Dim d As Dictionary(Of String, String) = ReadKeys(FileNameConfig)
+        Sync(d, False)
+        WriteKeys(FileNameConfig, d)
     End Sub
 
     ''' <summary>
@@ -165,16 +176,53 @@ Public Structure tsetting
         Item(d, reading, "RadioClientCmdr", RadioClientCmdr, "")
         Item(d, reading, "RadioClientHrd", RadioClientHrd, "")
         Item(d, reading, "ScanType", fScanType, 0)
+        Item(d, reading, "AnchorFreqs", AnchorFreqs, clsGlobal.GetAnchorFreqs)
+        Item(d, reading, "FFTLog", FFTLog, True)
         For x = 0 To Squelch.Length - 1
             Item(d, reading, "Squelch" & x, Squelch(x), 20)
         Next
         For x = 0 To MacroText.Length - 1
-            Item(d, reading, "MacroId" & x, MacroId(x), "")
-            Item(d, reading, "MacroText" & x, MacroText(x), "")
+            Item(d, reading, "MacroId" & x, MacroId(x), DefaultMacros(x * 2))
+            Item(d, reading, "MacroText" & x, MacroText(x), DefaultMacros(x * 2 + 1))
         Next
     End Sub
 
-    Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As String, ByVal def As String)
+    ''' <summary>
+    ''' Button text and macro text of the three banks of ten macros, in pairs.
+    ''' </summary>
+    Private Shared ReadOnly DefaultMacros() As String = { _
+        "CQ", "<TX>CQ CQ CQ de <MYCALL> <MYCALL> <MYCALL> pse k<LF><RX>", _
+        "Answer", "<TX><CALL> <CALL> de <MYCALL> <MYCALL> kn<LF><RX>", _
+        "Start", "<TX><LF><CALL> de <MYCALL><LF>", _
+        "RST", "Thanks for the call <NAME>. Your RST is <RST>.<LF>", _
+        "Name/QTH", "My name is <MYNAME> and my QTH is <MYQTH>, grid <MYGRID>.<LF>", _
+        "BTU", "<LF>btu <CALL> de <MYCALL> kn<LF><RX>", _
+        "73", "<LF>Thanks for the QSO <NAME>, 73. <CALL> de <MYCALL> sk<LF><RX>", _
+        "CW ID", "<CWID>", _
+        "UTC", "<DATETIME_UTC> UTC ", _
+        "RX Clear", "<RXCLEAR>", _
+        "QRZ?", "<TX>QRZ? de <MYCALL> k<LF><RX>", _
+        "AGN?", "<LF>Please repeat, <CALL> de <MYCALL> kn<LF><RX>", _
+        "Grid", "My grid is <MYGRID>.<LF>", _
+        "County", "My county is <MYCOUNTY>.<LF>", _
+        "Email", "My email is <MYEMAIL><LF>", _
+        "Web", "My web site is <MYWEB><LF>", _
+        "10-10", "My 10-10 number is <MYTENTEN>.<LF>", _
+        "Clubs", "VP <MYVP>  EPC <MYEPC>  070 <MY070><LF>", _
+        "QRL?", "<TX>QRL? de <MYCALL><LF><RX>", _
+        "SK", "<LF>sk<LF><RX>", _
+        "CQ DX", "<TX>CQ DX CQ DX de <MYCALL> <MYCALL> pse k<LF><RX>", _
+        "Long CQ", "<TX>CQ CQ CQ de <MYCALL> <MYCALL> <MYCALL><LF>CQ CQ CQ de <MYCALL> <MYCALL> <MYCALL> pse k<LF><RX>", _
+        "Calls", "<CALL> de <MYCALL> ", _
+        "Over", "<LF><CALL> de <MYCALL> kn<LF>", _
+        "Name", "My name is <MYNAME> <MYNAME>.<LF>", _
+        "QTH", "My QTH is <MYQTH> <MYQTH>.<LF>", _
+        "Time", "Local time <DATETIME><LF>", _
+        "ID", "<LF>de <MYCALL><LF>", _
+        "QRT", "<LF>73 de <MYCALL> QRT<LF><RXCLEAR>", _
+        "RX", "<RX>"}
+
+    Friend Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As String, ByVal def As String)
         If Not reading Then
             d(key) = value
         ElseIf d.ContainsKey(key) Then
@@ -184,19 +232,19 @@ Public Structure tsetting
         End If
     End Sub
 
-    Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Integer, ByVal def As Integer)
+    Friend Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Integer, ByVal def As Integer)
         Dim s As String = value.ToString
         Item(d, reading, key, s, def.ToString)
         value = CInt(s)
     End Sub
 
-    Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Single, ByVal def As Single)
+    Friend Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Single, ByVal def As Single)
         Dim s As String = value.ToString(Globalization.CultureInfo.InvariantCulture)
         Item(d, reading, key, s, def.ToString(Globalization.CultureInfo.InvariantCulture))
         value = Single.Parse(s, Globalization.CultureInfo.InvariantCulture)
     End Sub
 
-    Private Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Boolean, ByVal def As Boolean)
+    Friend Shared Sub Item(ByVal d As Dictionary(Of String, String), ByVal reading As Boolean, ByVal key As String, ByRef value As Boolean, ByVal def As Boolean)
         Dim s As String = value.ToString
         Item(d, reading, key, s, def.ToString)
         value = CBool(s)
