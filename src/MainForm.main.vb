@@ -25,6 +25,13 @@ Partial Public Class Main
     ''' </summary>
     Private Sub StartSoundCards()
         pskcoreLib.fnStartSoundCard(Me.Handle.ToInt32, clsGlobal.MySettings.DeviceIn, clsGlobal.MySettings.DeviceOut, 9)
+        PlaceChannels()
+    End Sub
+
+    ''' <summary>
+    ''' Puts each receive channel in the middle of its Channels slot and the TX frequency at TXFreq.
+    ''' </summary>
+    Private Sub PlaceChannels()
         For x As Integer = 0 To 8
             pskcoreLib.fnSetRXFrequency(clsGlobal.MySettings.Channels(x) + 50, clsGlobal.MySettings.AFCWidth, x)
         Next

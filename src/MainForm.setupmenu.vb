@@ -19,11 +19,7 @@ Partial Public Class Main
             pskcoreLib.fnStopSoundCard()
             StartSoundCards()
         Else
-            For x As Integer = 0 To 8
-                pskcoreLib.fnSetRXFrequency(clsGlobal.MySettings.Channels(x) + 50, clsGlobal.MySettings.AFCWidth, x)
-            Next
-            clsGlobal.txfrequency = clsGlobal.MySettings.TXFreq
-            pskcoreLib.fnSetTXFrequency(clsGlobal.txfrequency)
+            PlaceChannels()
         End If
         For x As Integer = 0 To 8
             pskcoreLib.fnSetSquelchThreshold(clsGlobal.MySettings.Squelch(x), clsGlobal.MySettings.SquelchResponse, x)
