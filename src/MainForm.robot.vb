@@ -18,16 +18,10 @@ Partial Public Class Main
     ''' View > Robot Log (and a double click on the robot status): newest entry first.
     ''' </summary>
     Private Sub RobotLogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RobotLogToolStripMenuItem.Click, lblRobotStatus.DoubleClick
-        Using form As Viewer = New Viewer
-            If System.IO.File.Exists(MyRobot.LogFileName) Then
-                form.lines = System.IO.File.ReadAllLines(MyRobot.LogFileName)
-                Array.Reverse(form.lines)
-                form.TextBox1.Lines = form.lines
-            End If
-            form.Text = "Robot Log"
-            form.TextBox1.SelectionStart = 0
-            form.ShowDialog(Me)
-        End Using
+        Dim lines() As String = {}
+        If System.IO.File.Exists(MyRobot.LogFileName) Then lines = System.IO.File.ReadAllLines(MyRobot.LogFileName)
+        Array.Reverse(lines)
+        ShowView("Robot Log", lines, 6)
     End Sub
 
     ''' <summary>

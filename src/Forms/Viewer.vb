@@ -8,7 +8,8 @@ Public Class Viewer
     Public lines() As String = {}
     ''' <summary>
     ''' 0 Catches (filter hides lines holding my callsign), 1 Fragments (filter keeps today's UTC
-    ''' lines), 2 LiveX cache, 3 LiveX output, 4 Socket errors, 5 Summary; 2 to 5 have no filter.
+    ''' lines), 2 LiveX cache, 3 LiveX output, 4 Socket errors, 5 Summary, 6 Robot log; 2 to 6 have no
+    ''' filter.
     ''' </summary>
     Public viewtype As Integer
     Friend WithEvents TextBox1 As New TextBox With {.Multiline = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill, .ReadOnly = True, .WordWrap = False, .Font = New Font(FontFamily.GenericMonospace, 9)}
