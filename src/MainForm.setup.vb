@@ -104,6 +104,10 @@ Partial Public Class config
 
             ' Personal - Radio Control
             edFirstName.Text = .FirstName
+            edLastName.Text = .LastName
+            edAddress.Text = .Address
+            edState.Text = .State
+            edZip.Text = .Zip
             edCity.Text = .QTH
             edCounty.Text = .County
             edTenTen.Text = .TenTen
@@ -239,6 +243,10 @@ Partial Public Class config
 
             ' Personal - Radio Control
             .FirstName = edFirstName.Text
+            .LastName = edLastName.Text
+            .Address = edAddress.Text
+            .State = edState.Text
+            .Zip = edZip.Text
             .QTH = edCity.Text
             .County = edCounty.Text
             .TenTen = edTenTen.Text
@@ -247,6 +255,7 @@ Partial Public Class config
             .P070 = edP070.Text
             .Email = edEmail.Text
             .WebSite = edWeb.Text
+            .Radio = If(rbHRD.Checked, 1, 0)
             .RadioClientCmdr = txtCommander.Text
             .RadioClientHrd = txtHRD.Text
             .RadioAutoStart = cbAutoStart.Checked
@@ -363,6 +372,7 @@ Partial Public Class config
         Dim idx As Integer = cboBand1.FindStringExact(cboBand1.Text.Trim)
         If idx < 0 Then idx = clsGlobal.MySettings.Band
         cboBand1.SelectedIndex = idx
+        cboBand1.Text = cboBand1.Items(idx).ToString
         fbandChange = (idx <> clsGlobal.MySettings.Band)
     End Sub
 #End Region

@@ -19,7 +19,7 @@ Public Structure tsetting
     Public HideWaterfall, LivexEnable, LurkerMode, ParaMarks, ShowUTC, WatchDogEnable, EnableMarquee As Boolean
     Public RadioAutoStart, RadioPTT As Boolean
     Public FFTAverage, FFTMaxScale, FFTClip, Radio, PropNetMap, DeviceIn, DeviceOut As Integer
-    Public FirstName, QTH, County, TenTen, VP, EPC, P070, Email, WebSite As String
+    Public FirstName, LastName, Address, State, Zip, QTH, County, TenTen, VP, EPC, P070, Email, WebSite As String
     Public Host1, Host2, Host3 As String
     Public TimeServer As String
     Public TimePort As Integer
@@ -154,6 +154,10 @@ Public Structure tsetting
         Item(d, reading, "DeviceOut", DeviceOut, 0)
         Item(d, reading, "PropNetMap", PropNetMap, 12)
         Item(d, reading, "FirstName", FirstName, "")
+        Item(d, reading, "LastName", LastName, "")
+        Item(d, reading, "Address", Address, "")
+        Item(d, reading, "State", State, "")
+        Item(d, reading, "Zip", Zip, "")
         Item(d, reading, "QTH", QTH, "")
         Item(d, reading, "County", County, "")
         Item(d, reading, "TenTen", TenTen, "")
