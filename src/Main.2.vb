@@ -83,6 +83,7 @@ Partial Public Class Main
 
     fnAbortTX()
     TimeOutTimer.Stop()
+    PreambleTimer.Stop()
 
   End Sub
   Public Sub CharReady(ByVal wParam As Integer, ByVal lParam As Integer)

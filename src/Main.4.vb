@@ -149,6 +149,7 @@ Partial Public Class Main
     Private Sub AbortTXToolStripMenuItem_Click(ByVal sender As System.Object, _
                          ByVal e As System.EventArgs) Handles AbortTXToolStripMenuItem.Click
         pskcoreLib.fnAbortTX()
+        PreambleTimer.Stop()
         StatusChange(0, 0)
     End Sub
 
@@ -357,11 +358,9 @@ Partial Public Class Main
             ' and Channels must cover channel-2 to channel+2.
             If (dcd(channel) Or dcd(channel + 1) Or dcd(channel + 2)) Then
                 channel = channel + 2                    '//Incr Channel to center of span
-                xfreq = clsGlobal.MySettings.Channels(channel) + 50
-                If dcd(channel) Then
+                If ChannelBusy(channel) Then
                     channel = channel - 4                '//Check Channel 2 down
-                    xfreq = clsGlobal.MySettings.Channels(channel) + 50
-                    If dcd(channel) Then
+                    If ChannelBusy(channel) Then
                         ' If every candidate is busy, nothing is sent and the next try waits
                         ' BusyDelay*60, so a BusyDelay of 5 gives 300.
                         TXCountDown = clsGlobal.MySettings.BusyDelay * 60
@@ -373,17 +372,13 @@ Partial Public Class Main
             ' With only a single-channel check, the order tried from the start channel is +1, -1,
             ' +2, -2. From 10 that is 11, 9, 12, 8. dcd must cover channel-2 to channel+2.
             channel = channel + 1                        '//Incr Channel
-            xfreq = clsGlobal.MySettings.Channels(channel) + 50
-            If dcd(channel) Then
+            If ChannelBusy(channel) Then
                 channel = channel - 2                    '//Check next Channel
-                xfreq = clsGlobal.MySettings.Channels(channel) + 50
-                If dcd(channel) Then
+                If ChannelBusy(channel) Then
                     channel = channel + 3                '//Check next Channel
-                    xfreq = clsGlobal.MySettings.Channels(channel) + 50
-                    If dcd(channel) Then
+                    If ChannelBusy(channel) Then
                         channel = channel - 4            '//Check next Channel
-                        xfreq = clsGlobal.MySettings.Channels(channel) + 50
-                        If dcd(channel) Then             '//If all full the exit
+                        If ChannelBusy(channel) Then     '//If all full the exit
                             TXCountDown = clsGlobal.MySettings.BusyDelay * 60
                             Exit Sub                     '//All Busy, so skip Xmission
                         End If
@@ -391,6 +386,8 @@ Partial Public Class Main
                 End If
             End If
         End If
+        ' A beacon moved off its own channel goes 50 Hz into the channel it moved to.
+        If channel <> clsGlobal.GetChannel(xfreq) Then xfreq = clsGlobal.MySettings.Channels(channel) + 50
         chk = False
         Try
             ' A band index outside tband switches to lurker mode and skips this beacon.
@@ -437,6 +434,12 @@ Partial Public Class Main
         ' Only the preamble, framed by line feeds, goes out now.
         pskcoreLib.fnSendTXString(vbLf & preamble & vbLf)
     End Sub
+    ''' <summary>
+    ''' A busy search candidate outside the nine channels 0 to 8 counts as busy.
+    ''' </summary>
+    Private Function ChannelBusy(ByVal channel As Integer) As Boolean
+        Return channel < 0 OrElse channel > 8 OrElse dcd(channel)
+    End Function
     Private Sub PreambleTimer_Timeout() Handles PreambleTimer.Elapsed
         ' Disabled first so the payload is sent once per beacon.
         PreambleTimer.Enabled = False
@@ -511,7 +514,9 @@ Partial Public Class Main
         End If
         ' Every report is cached with a sortable UTC stamp even when LiveX is off. The cache goes
         ' out on the next connect, such as from Send Catch.
-        clsGlobal.CatchCache.Add(Date.UtcNow.ToString("s") + "|" + sbuff)
+        SyncLock clsGlobal.CatchCache
+            clsGlobal.CatchCache.Add(Date.UtcNow.ToString("s") + "|" + sbuff)
+        End SyncLock
         If clsGlobal.MySettings.LivexEnable Then
             ConnectToLivex()
         End If
@@ -597,8 +602,12 @@ Partial Public Class Main
     End Sub
     Private Sub Livex_Connect_tcp()
         ' Sends a snapshot of the cache, then empties it.
-        MyLivex.Execute(clsGlobal.CatchCache.ToArray())
-        clsGlobal.CatchCache.Clear()
+        Dim snapshot() As String
+        SyncLock clsGlobal.CatchCache
+            snapshot = clsGlobal.CatchCache.ToArray()
+            clsGlobal.CatchCache.Clear()
+        End SyncLock
+        MyLivex.Execute(snapshot)
 
     End Sub
 
