@@ -23,6 +23,8 @@ Public Class CRCChecker
     ''' </summary>
     Private Sub ShowCheck() Handles txtReport.TextChanged
         Dim s As String = txtReport.Text
+        lblCRC.Text = ""
+        lblVerdict.Text = ""
         ' crc16 takes no empty text.
         If s = "" Then Exit Sub
         lblCRC.Text = "CRC: " & clsGlobal.crc16(s).ToString("X4")
