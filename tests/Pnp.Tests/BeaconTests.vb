@@ -41,22 +41,27 @@ Public Class BeaconTests
     End Sub
 
     ''' <summary>
-    ''' The TX frequency 1500 lies in channel 4 (channels 100 Hz wide from 1050); busy channels
-    ''' move the beacon to another channel's centre, or skip it for BusyDelay minutes.
+    ''' The TX frequency 1500 lies in channel 4 (channels 100 Hz wide from 1050), channel 0 with All
+    ''' Above (scan type 1) and channel 8 with All Below (2); busy channels move the beacon to
+    ''' another of the nine channels' centre, or skip it for BusyDelay minutes.
     ''' </summary>
     <Theory>
-    <InlineData(False, "4", 1600)>
-    <InlineData(False, "4 5", 1400)>
-    <InlineData(False, "4 5 3", 1700)>
-    <InlineData(False, "4 5 3 6", 1300)>
-    <InlineData(False, "4 5 3 6 2", 0)>
-    <InlineData(False, "5 6", 1500)>
-    <InlineData(True, "5", 1700)>
-    <InlineData(True, "6 4", 1300)>
-    <InlineData(True, "6 2", 0)>
-    <InlineData(True, "3 7", 1500)>
-    Public Sub BusyChannelsMoveTheBeacon(ByVal aboveBelow As Boolean, ByVal busy As String, ByVal freq As Integer)
-        Dim m As Main = StartMain("DCDAboveBelow=" & aboveBelow, "BusyDelay=7")
+    <InlineData(False, 0, "4", 1600)>
+    <InlineData(False, 0, "4 5", 1400)>
+    <InlineData(False, 0, "4 5 3", 1700)>
+    <InlineData(False, 0, "4 5 3 6", 1300)>
+    <InlineData(False, 0, "4 5 3 6 2", 0)>
+    <InlineData(False, 0, "5 6", 1500)>
+    <InlineData(True, 0, "5", 1700)>
+    <InlineData(True, 0, "6 4", 1300)>
+    <InlineData(True, 0, "6 2", 0)>
+    <InlineData(True, 0, "3 7", 1500)>
+    <InlineData(False, 1, "0 1", 1700)>
+    <InlineData(True, 1, "0 2", 0)>
+    <InlineData(False, 2, "8", 1400)>
+    <InlineData(True, 2, "8", 1300)>
+    Public Sub BusyChannelsMoveTheBeacon(ByVal aboveBelow As Boolean, ByVal scan As Integer, ByVal busy As String, ByVal freq As Integer)
+        Dim m As Main = StartMain("DCDAboveBelow=" & aboveBelow, "BusyDelay=7", "ScanType=" & scan)
         Try
             SetPrivate(m, "TXCountDown", 5)
             Dim dcd() As Boolean = GetPrivate(m, "dcd")
@@ -72,6 +77,25 @@ Public Class BeaconTests
                 Assert.Equal(freq, clsGlobal.txfrequency)
                 Assert.True(pskcoreLib.fnGetTXCharsRemaining() > 0)
             End If
+        Finally
+            Finish(m)
+        End Try
+    End Sub
+
+    ''' <summary>Abort TX or the TX watchdog during an ID's preamble drops the ID's payload.</summary>
+    <Theory>
+    <InlineData("AbortTXToolStripMenuItem_Click")>
+    <InlineData("TimoutTimer_OnTimer")>
+    Public Sub EndingTXDuringThePreambleDropsThePayload(ByVal ender As String)
+        Dim m As Main = StartMain("Preamble=PNP")
+        Try
+            m.btnID.PerformClick()
+            Dim preamble As Timer = GetPrivate(m, "PreambleTimer")
+            Assert.True(Pump(2000, Function() m.RxBuf4.Text.Contains("PNP")))
+            CallPrivate(m, ender, Nothing, Nothing)
+            Pump(CInt(preamble.Interval) + 500)
+            Assert.Equal(0, pskcoreLib.fnGetTXCharsRemaining())
+            Assert.DoesNotContain("N0CALL", m.RxBuf4.Text)
         Finally
             Finish(m)
         End Try
@@ -124,19 +148,14 @@ Public Class BeaconTests
     <Fact>
     Public Sub MacroEditorOkKeepsTheMacroAcrossAReload()
         Dim m As Main = StartMain()
-        Dim t As New Windows.Forms.Timer With {.Interval = 50}
         Dim shown As String = Nothing
-        AddHandler t.Tick, Sub()
-                               Dim ed As MacroEditor = Application.OpenForms.OfType(Of MacroEditor).FirstOrDefault
-                               If ed Is Nothing OrElse Not ed.Visible Then Exit Sub
-                               t.Stop()
-                               shown = ed.ButtonText
-                               ed.ButtonText = "Hello"
-                               ed.MacroText = "<TX>Hello de <MYCALL><RX>"
-                               ed.AcceptButton.PerformClick()
-                           End Sub
+        Dim t As Windows.Forms.Timer = WhenOpen(Of MacroEditor)(Sub(ed)
+                                                                    shown = ed.ButtonText
+                                                                    ed.ButtonText = "Hello"
+                                                                    ed.MacroText = "<TX>Hello de <MYCALL><RX>"
+                                                                    ed.AcceptButton.PerformClick()
+                                                                End Sub)
         Try
-            t.Start()
             CallPrivate(m, "btnMacro0_MouseUp", m.btnMacro0, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
             Assert.Equal("CQ", shown)
             Assert.Equal("Hello", m.btnMacro0.Text)

@@ -37,6 +37,32 @@ Public Module Harness
         End If
     End Sub
 
+    ''' <summary>Runs act on the first form of type T other than Main once it shows (from inside its modal loop).</summary>
+    Public Function WhenOpen(Of T As Form)(ByVal act As Action(Of T)) As Timer
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible AndAlso Not TypeOf x Is Main)
+                                If f Is Nothing Then Exit Sub
+                                tm.Stop()
+                                act(f)
+                            End Sub
+        tm.Start()
+        Return tm
+    End Function
+
+    ''' <summary>Opens a view, reads its lines (with the filter box set as asked) and closes it.</summary>
+    Public Function ReadView(ByVal open As Action, Optional ByVal filter As Boolean = False) As String()
+        Dim shown() As String = Nothing
+        Using WhenOpen(Of Viewer)(Sub(v)
+                                      v.cbFilter.Checked = filter
+                                      shown = v.TextBox1.Lines
+                                      v.Close()
+                                  End Sub)
+            open()
+        End Using
+        Return shown
+    End Function
+
     ''' <summary>Runs the form's message loop for ms milliseconds or until done() holds.</summary>
     Public Function Pump(ByVal ms As Integer, Optional ByVal done As Func(Of Boolean) = Nothing) As Boolean
         Dim start As Integer = Environment.TickCount

@@ -10,24 +10,6 @@ Public Class LivexTests
         l.Stop()
     End Function
 
-    ''' <summary>Opens a view, reads its lines (with the filter box set as asked) and closes it.</summary>
-    Private Shared Function ReadView(ByVal open As Action, Optional ByVal filter As Boolean = False) As String()
-        Dim shown() As String = Nothing
-        Using t As New Windows.Forms.Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   Dim v As Viewer = Application.OpenForms.OfType(Of Viewer).FirstOrDefault
-                                   If v Is Nothing OrElse Not v.Visible Then Return
-                                   t.Stop()
-                                   v.cbFilter.Checked = filter
-                                   shown = v.TextBox1.Lines
-                                   v.Close()
-                               End Sub
-            t.Start()
-            open()
-        End Using
-        Return shown
-    End Function
-
     <Fact>
     Public Sub CatchReachesTheSecondHostAfterTheLoginLine()
         Dim port As Integer = FreePort(), closed As Integer = FreePort()
@@ -57,6 +39,14 @@ Public Class LivexTests
                 Assert.True(Pump(8000, Function() File.Exists(logfile) AndAlso File.ReadAllText(logfile).Contains("# logresp N0CALL verified")))
                 Assert.Contains("# logresp N0CALL verified", ReadView(Sub() CallPrivate(m, "LivexOutputToolStripMenuItem_Click", Nothing, EventArgs.Empty)))
                 Assert.True(Pump(5000, Function() clsGlobal.CatchCache.Count = 0))
+                ' Two catches together: each report reaches the server once.
+                Dim second As String = "K1ABC>HK:[io91wm]PHG2360/"
+                m.SendToLiveX(second & "^" & clsGlobal.crc16(second).ToString("X4"), 0, clsGlobal.MySettings.TXFreq + 50, 7)
+                m.SendToLiveX(report, 0, clsGlobal.MySettings.TXFreq + 50, 7)
+                Assert.True(Pump(10000, Function() got.Count >= 7))
+                Pump(1000)
+                Assert.Equal(2, got.Where(Function(l) l = got(2)).Count)
+                Assert.Single(got, Function(l) l.StartsWith("K1ABC"))
             Finally
                 StopMain(m)
                 p.Kill()

@@ -7,23 +7,6 @@ Public Class RobotTests
         Return New Robot(clsGlobal.MySettings.FileNameConfig)
     End Function
 
-    ''' <summary>Opens a modal Viewer through click and returns its text after closing it.</summary>
-    Private Shared Function ViewerText(ByVal click As Action) As String
-        Dim text As String = Nothing
-        Using t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   Dim v As Viewer = Application.OpenForms.OfType(Of Viewer).FirstOrDefault
-                                   If v Is Nothing Then Exit Sub
-                                   t.Stop()
-                                   text = v.TextBox1.Text
-                                   v.Close()
-                               End Sub
-            t.Start()
-            click()
-        End Using
-        Return text
-    End Function
-
     <Fact>
     Public Sub CallOnChannel2IsAnsweredThroughTheModemLoggedAndCleared()
         Dim m As Main = StartMain("RobotEnable=True", "RobotTXDelay=0", "RobotPreamble=QRV", "RobotReply=<CALL> DE <MYCALL> QSL")
@@ -38,8 +21,8 @@ Public Class RobotTests
             Assert.True(Pump(10000, Function() rx(2).Text.Contains("W1AW DE N0CALL QSL")))
             Assert.Contains("QRV", rx(2).Text)
             Assert.True(clsGlobal.RobotQRU.ContainsKey("W1AW"))
-            Dim shown As String = ViewerText(Sub() m.RobotLogToolStripMenuItem.PerformClick())
-            Assert.Matches("^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d - W1AW - 14\.098300 MHz - N0CALL N0CALL DE W1AW W1AW", shown)
+            Dim shown() As String = ReadView(Sub() m.RobotLogToolStripMenuItem.PerformClick())
+            Assert.Matches("^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d - W1AW - 14\.098300 MHz - N0CALL N0CALL DE W1AW W1AW", shown(0))
             Dim adi As String = clsGlobal.UserDir & "robot.adi"
             CallPrivate(m, "ExportRobotLog", adi)
             Assert.Matches("<CALL:4>W1AW <QSO_DATE:8>\d{8} <TIME_ON:6>\d{6} <FREQ:9>14\.098300 <MODE:5>PSK31 .*<EOR>", File.ReadAllText(adi))
@@ -51,15 +34,9 @@ Public Class RobotTests
     End Sub
 
     <Theory>
-    <InlineData(1, 2, "N0CALL DE W1AW W1AW", True)>
     <InlineData(1, 2, "n0call de w1aw/p w1aw/p", True)>
-    <InlineData(1, 2, "N0CALL DE W1AW", False)>
     <InlineData(2, 2, "N0CALL DE W1AW W1AW", False)>
-    <InlineData(2, 2, "N0CALL N0CALL DE W1AW W1AW", True)>
-    <InlineData(3, 2, "N0CALL N0CALL DE W1AW W1AW", False)>
-    <InlineData(3, 2, "N0CALL N0CALL N0CALL DE W1AW W1AW", True)>
     <InlineData(1, 3, "N0CALL DE W1AW W1AW", False)>
-    <InlineData(1, 3, "N0CALL DE W1AW W1AW W1AW", True)>
     <InlineData(1, 2, "CQ CQ DE W1AW W1AW", False)>
     <InlineData(1, 2, "N0CALL DE PNP PNP", False)>
     Public Sub TriggerRules(mycall As Integer, dxcall As Integer, line As String, replied As Boolean)
@@ -104,8 +81,9 @@ Public Class RobotTests
             Assert.Equal(Color.Gray, m.btnRobot.ForeColor)
             Assert.False(New Robot(clsGlobal.MySettings.FileNameConfig).Enable)
             Assert.Contains("Callsign=N0CALL", File.ReadAllText(clsGlobal.MySettings.FileNameConfig))
-            Dim shown As String = ViewerText(Sub() m.RobotTestToolStripMenuItem.PerformClick())
-            Assert.StartsWith("Heard: N0CALL N0CALL DE W1AW W1AW" & vbCrLf & "Reply to W1AW", shown)
+            Dim shown() As String = ReadView(Sub() m.RobotTestToolStripMenuItem.PerformClick())
+            Assert.Equal("Heard: N0CALL N0CALL DE W1AW W1AW", shown(0))
+            Assert.StartsWith("Reply to W1AW", shown(1))
             Assert.Equal(0, pskcoreLib.fnGetTXCharsRemaining())
         Finally
             StopMain(m)

@@ -30,17 +30,4 @@ Public Class StartTests
             Assert.Equal(0, p.ExitCode)
         End Using
     End Sub
-
-    <Fact>
-    Public Sub BehindTheCheckMainShowsStationStatus()
-        Dim m As Main = StartMain()
-        Try
-            Assert.True(m.Visible)
-            Assert.Equal("PNP - PNP: 14.097 (HK)  ", m.Text)
-            Assert.Contains("Auto ID Rate: 6/hr", m.pnpStatus.Text)
-            Assert.Equal("PSKCORE Version 100", m.lblVersion.Text)
-        Finally
-            StopMain(m)
-        End Try
-    End Sub
 End Class

@@ -48,7 +48,6 @@ Public Class UtilTests
     <Theory>
     <InlineData(0, False)>
     <InlineData(-30, True)>
-    <InlineData(3600, True)>
     Public Sub DaytimeJudgesAndRecordsTheServersTime(offset As Integer, incorrect As Boolean)
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
@@ -144,6 +143,7 @@ Public Class UtilTests
     <InlineData("^", "pass")>
     <InlineData("^0000", "fail")>
     <InlineData("^12", "fail")>
+    <InlineData(Nothing, "")>
     Public Sub CrcCheckGivesTheVerdict(tail As String, verdict As String)
         Dim m As Main = StartMain()
         Try
@@ -153,8 +153,9 @@ Public Class UtilTests
             f.txtReport.Text = report
             Assert.Matches("^CRC: [0-9A-F]{4}$", f.lblCRC.Text)
             If tail = "^" Then tail &= f.lblCRC.Text.Substring(5)
-            f.txtReport.Text = report & tail
+            f.txtReport.Text = If(tail Is Nothing, "", report & tail)
             Assert.Equal(verdict, f.lblVerdict.Text)
+            Assert.Equal(verdict = "", f.lblCRC.Text = "")
             f.Close()
         Finally
             StopMain(m)

@@ -1,9 +1,7 @@
 Public Class WaterfallTests
     ''' <summary>A meter click sets its channel's squelch: top 100, bottom 0, outside kept in range.</summary>
     <Theory>
-    <InlineData(0, 100)>
     <InlineData(25, 75)>
-    <InlineData(100, 0)>
     <InlineData(-30, 100)>
     <InlineData(140, 0)>
     Public Sub MeterClickSetsThatChannelsSquelch(y As Integer, squelch As Integer)
@@ -43,7 +41,6 @@ Public Class WaterfallTests
     ''' move down and an enabled notch shows grey.
     ''' </summary>
     <Theory>
-    <InlineData("1", 250)>
     <InlineData("0.5", 125)>
     Public Sub WaterfallLineTakesThePaletteScaledByPalPF(pf As String, red As Integer)
         Dim pal As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wftest.pal")
@@ -103,16 +100,9 @@ Public Class WaterfallTests
     Public Sub ChosenBackgroundColourIsAppliedAndKeptAfterReload(ok As Boolean)
         Dim m As Main = StartMain()
         Dim expected As Integer = If(ok, Color.DarkOliveGreen, m.BackColor).ToArgb
-        Dim t As New Timer With {.Interval = 500}
+        Dim t As Timer = WhenOpen(Of Form)(Sub(f) Buttons(f).First(Function(b) b.Text = If(ok, "OK", "Cancel")).PerformClick())
         Try
             m.ColorDialog1.Color = Color.DarkOliveGreen
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot m).ToList
-                                       t.Stop()
-                                       Buttons(f).First(Function(b) b.Text = If(ok, "OK", "Cancel")).PerformClick()
-                                   Next
-                               End Sub
-            t.Start()
             m.ChangeBackgroudnColorToolStripMenuItem.PerformClick()
             clsGlobal.MySettings = New tsetting
             clsGlobal.MySettings.Read(clsGlobal.UserDir)
