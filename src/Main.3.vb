@@ -369,7 +369,7 @@ Partial Public Class Main
 #Region "Close down notify icon"
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         ' Under Mono, Show raises Resize while the form still reads as minimized, and Main_Resize
-        ' would hide it again: Main_Resize waits until the state is Normal.
+        ' would hide it again: Main_Resize is held off until the state is Normal.
         appenabled = False
         Me.Show()
         Me.WindowState = FormWindowState.Normal
