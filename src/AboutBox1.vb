@@ -8,6 +8,7 @@ Public NotInheritable Class AboutBox1
         Dim ThreadHandler As New ThreadExceptionHandler
         ' Routes unhandled UI-thread exceptions to ThreadExceptionHandler.
         AddHandler Application.ThreadException, AddressOf ThreadHandler.Application_ThreadException
+        AddHandler Me.FormClosed, Sub() RemoveHandler Application.ThreadException, AddressOf ThreadHandler.Application_ThreadException
 
         ' The setting holds the colour as a packed 32-bit ARGB integer.
         Me.BackColor = Drawing.Color.FromArgb(GlobalStuff.clsGlobal.MySettings.BackgroundColor)

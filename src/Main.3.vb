@@ -314,7 +314,7 @@ Partial Public Class Main
 
         ' Resets the catch list at 00:00:01 UTC, the start of each UTC day.
         If (Date.UtcNow.Hour = 0) And (Date.UtcNow.Minute = 0) And (Date.UtcNow.Second = 1) Then
-            clsGlobal.CatchListFileName &= "SummaryList" & Date.UtcNow.ToString("MMMddyyyy") & ".bin"
+            clsGlobal.CatchListFileName = clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\SummaryList" & Date.UtcNow.ToString("MMMddyyyy") & ".bin"
             clsGlobal.CatchList.Clear()
         End If
 

@@ -107,16 +107,19 @@ Partial Public Class Main
         Dim b As Byte
 
         For Each c In macro
-            b = AscW(c)
+            b = Asc(c)
             ' Each character is posted to TXBuf as WM_CHAR, and TXBuf's KeyPress handler passes it
             ' to the modem. Control codes are posted too, besides being acted on below.
             clsGlobal.PostMessage(TXBuf.Handle, clsGlobal.WM_CHAR, b, 0)
             Select Case b
                 Case 0 To 2                          '// Keyboard control character
                 Case 3, 4
+                    ' The characters posted so far reach TXBuf and the modem first.
+                    Application.DoEvents()
                     If b = 4 Then TXBuf.Clear()
                     clsGlobal.TXRX(False, clsGlobal.MySettings.TXFreq)
                 Case 5
+                    Application.DoEvents()
                     ' Same call the Send CW ID menu uses.
                     pskcoreLib.fnSendTXCharacter(2, 1)
             End Select
@@ -479,7 +482,8 @@ Partial Public Class Main
         MsgEnd = "TMSTAMP"
         If CatchType = 0 Then
             sbuff = buf.ToUpper
-            tidx = sbuff.IndexOf("]") Or sbuff.IndexOf("</")
+            tidx = sbuff.IndexOf("]")
+            If tidx < 0 Then tidx = sbuff.IndexOf("</")
             If (tidx > 0) Then
                 tstr = sbuff.Substring(tidx - 2, 3)
                 sbuff = sbuff.Replace(tstr, tstr.ToLower)

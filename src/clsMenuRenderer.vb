@@ -18,8 +18,9 @@ Public Class clsMenuRenderer
 
     Protected Overrides Sub OnRenderToolStripBackground(ByVal e As System.Windows.Forms.ToolStripRenderEventArgs)
         MyBase.OnRenderToolStripBackground(e)
-        Dim dBrush = New Drawing2D.LinearGradientBrush(e.AffectedBounds, clrHorBG_GrayBlue, clrHorBG_White, Drawing2D.LinearGradientMode.Horizontal)
-        e.Graphics.FillRectangle(dBrush, e.AffectedBounds)
+        Using dBrush = New Drawing2D.LinearGradientBrush(e.AffectedBounds, clrHorBG_GrayBlue, clrHorBG_White, Drawing2D.LinearGradientMode.Horizontal)
+            e.Graphics.FillRectangle(dBrush, e.AffectedBounds)
+        End Using
     End Sub
 
     Protected Overrides Sub OnRenderImageMargin(ByVal e As System.Windows.Forms.ToolStripRenderEventArgs)

@@ -138,7 +138,7 @@ Public Class clsRigDDE
                     sfreq = ddeFreq.Request(hrdFreqItem, 6000)
 
                     'modify for local settings like decimal is a , 
-                    Freq = ReplaceFirstOccurrance(sfreq, ".", ",")
+                    Freq = ReplaceFirstOccurrance(sfreq, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
 
                     Mode = ddeMode.Request(hrdModeItem, 6000)
                     Model = ddeMode.Request(hrdRadioItem, 6000)
@@ -192,7 +192,7 @@ Public Class clsRigDDE
             RaiseEvent OnFreq(fStr)
         Else
             'hrd
-            RaiseEvent OnFreq(ReplaceFirstOccurrance(fStr, ".", ","))
+            RaiseEvent OnFreq(ReplaceFirstOccurrance(fStr, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
         End If
     End Sub
 
@@ -341,10 +341,10 @@ Public Class clsRigDDE
         Else
             'hrd
             sfreq = ddeFreq.Request(hrdFreqItem, 6000)
-            Freq = ReplaceFirstOccurrance(sfreq, ".", ",")
+            Freq = ReplaceFirstOccurrance(sfreq, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
         End If
         ' Divides the rig value by 1000: "14074000" returns "14074". The string is parsed with
-        ' current culture rules, which is why HRD's dot becomes a comma first.
+        ' current culture rules, which is why HRD's dot becomes the culture's decimal mark first.
         Return CStr(CSng(Freq) / 1000)
     End Function
 

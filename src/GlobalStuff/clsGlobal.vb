@@ -174,7 +174,7 @@ Friend Class clsGlobal
     Public Shared Function RandomBoolean() As Boolean
         Dim gen As New Random(Environment.TickCount)
         Dim randomValue As Integer
-        randomValue = gen.Next(-1, 0)
+        randomValue = gen.Next(-1, 1)
         Return randomValue <> 0
     End Function
 

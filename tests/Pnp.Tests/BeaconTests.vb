@@ -127,6 +127,7 @@ Public Class BeaconTests
 
     <Theory>
     <InlineData("<TX>CQ de <MYCALL><RX>", "CQ de N0CALL")>
+    <InlineData("<TX>73 Ω<RXCLEAR>", "73 ?")>
     <InlineData("", "")>
     Public Sub MacroClickSendsTheExpandedText(ByVal macro As String, ByVal sent As String)
         Dim m As Main = StartMain("MacroText0=" & macro)
@@ -138,7 +139,8 @@ Public Class BeaconTests
                                                 Return sent <> "" AndAlso m.RxBuf4.Text.Contains(sent) AndAlso Not clsGlobal.Transmitting
                                             End Function)
             Assert.Equal(sent <> "", started)
-            Assert.Equal(sent, m.RxBuf4.Text.Replace(Chr(3), ""))
+            Assert.Equal(sent, m.RxBuf4.Text.Replace(Chr(3), "").Replace(Chr(4), ""))
+            If macro.Contains("<RXCLEAR>") Then Assert.Equal("", m.TXBuf.Text)
             Assert.False(clsGlobal.Transmitting)
         Finally
             Finish(m)

@@ -56,14 +56,17 @@ Public Class RigTests
     End Sub
 
     <Theory>
-    <InlineData(0, "14.074", "USB", Cmdr & "EXECUTE=000xcvrfreqmode<xcvrfreq:5>14074<xcvrmode:3>USB")>
-    <InlineData(1, "14.0745678", "LSB", "HRD_RADIO_000|HRD_CAT|EXECUTE=freq 14074568;HRD_RADIO_000|HRD_CAT|EXECUTE=drop mode=LSB")>
-    Public Sub SendDataBuildsEachProgramsCommands(radio As Integer, freq As String, mode As String, expected As String)
-        Dim dir As String = NewServer(Cmdr & "RcvFreq=1", Cmdr & "RadioMode=USB", Cmdr & "RadioModel=X",
-                                      "HRD_RADIO_000|HRD_CAT|HRD_FREQUENCY=1", "HRD_RADIO_000|HRD_CAT|HRD_MODE=USB", "HRD_RADIO_000|HRD_CAT|HRD_RADIO=X")
+    <InlineData(0, "14.074", "USB", Cmdr & "EXECUTE=000xcvrfreqmode<xcvrfreq:5>14074<xcvrmode:3>USB", 14074000)>
+    <InlineData(1, "14.0745678", "LSB", "HRD_RADIO_000|HRD_CAT|EXECUTE=freq 14074568;HRD_RADIO_000|HRD_CAT|EXECUTE=drop mode=LSB", 14074000.5)>
+    Public Sub SendDataBuildsEachProgramsCommands(radio As Integer, freq As String, mode As String, expected As String, heard As Double)
+        Dim dir As String = NewServer(Cmdr & "RcvFreq=14074000", Cmdr & "RadioMode=USB", Cmdr & "RadioModel=X",
+                                      "HRD_RADIO_000|HRD_CAT|HRD_FREQUENCY=14074000.5", "HRD_RADIO_000|HRD_CAT|HRD_MODE=USB", "HRD_RADIO_000|HRD_CAT|HRD_RADIO=X")
         Dim rig As New clsRigDDE With {.InterfaceType = radio}
+        Dim rigFreq As String = Nothing
+        AddHandler rig.OnFreq, Sub(f) rigFreq = f
         rig.Connect(True, Nothing)
         Try
+            Assert.Equal(heard, CDbl(rigFreq))
             rig.SendData(freq, mode)
             Assert.Equal(expected, Executed(dir))
         Finally
