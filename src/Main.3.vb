@@ -409,7 +409,7 @@ Partial Public Class Main
             ' Terminal mode switches off channels 1 to 8 and leaves only channel 0 receiving.
             For X = 1 To 8
                 pskcoreLib.fnEnableRXChannel(X, 0)
-                pskcoreLib.fnSetSquelchThreshold(clsGlobal.MySettings.Squelch(X), clsGlobal.MySettings.SquelchResponse, 0)
+                pskcoreLib.fnSetSquelchThreshold(clsGlobal.MySettings.Squelch(X), clsGlobal.MySettings.SquelchResponse, X)
             Next
             lblTimeToTX.Text = ""
             lblRobotStatus.Text = ""
@@ -421,7 +421,6 @@ Partial Public Class Main
             RXBuffer(0) = RxBuf
 
             MMLevel(0) = smeter9
-            pskcoreLib.fnSetTXFrequency(clsGlobal.txfrequency)
             mnuTXPropNetID.Enabled = False
             mnuLockTX.Visible = True
 
@@ -429,6 +428,7 @@ Partial Public Class Main
             If lockTXRX = True Then
                 clsGlobal.txfrequency = FreqArray(0)
             End If
+            pskcoreLib.fnSetTXFrequency(clsGlobal.txfrequency)
             pnpStatus.Visible = False
             btnID.Visible = False
             SelfidToolStripMenuItem.Visible = False

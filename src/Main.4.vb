@@ -62,6 +62,7 @@ Partial Public Class Main
                 MyFile = MyText.Split(">")(1)
                 st = File.OpenText(MyFile)
                 MyText = st.ReadToEnd & vbCr
+                st.Close()
             End If
         Catch ex
             MessageBox.Show(ex.Message & ex.StackTrace.ToString, "IO Exception", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

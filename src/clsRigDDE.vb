@@ -63,7 +63,7 @@ Public Class clsRigDDE
 
     ''' <summary>
     ''' Placeholder clients so Disconnect and TryExecute have an object before Connect; Connect
-    ''' replaces both.
+    ''' releases and replaces both.
     ''' </summary>
     Private WithEvents ddeFreq As New NDde.Client.DdeClient("", "")
     Private WithEvents ddeMode As New NDde.Client.DdeClient("", "")
@@ -81,13 +81,18 @@ Public Class clsRigDDE
             Return fInterfaceType
         End Get
         Set(value As enuInterFaceType)
+            ' The same choice keeps the live conversations; another one releases them, and Connect
+            ' makes the new pair.
+            If value = fInterfaceType Then Exit Property
             fInterfaceType = value
+            ddeFreq.Dispose()
+            ddeMode.Dispose()
             If value = enuInterFaceType.INTER_CMDR Then
-                ddeFreq = New DdeClient(cmdrService, cmdrTXcmd)
+                ddeFreq = New DdeClient(cmdrService, cmdrTopic)
                 ddeMode = New DdeClient(cmdrService, cmdrTopic)
                 ddeClientName = "Commander"
             Else
-                ddeFreq = New DdeClient(hrdService, hrdTXcmd)
+                ddeFreq = New DdeClient(hrdService, hrdTopic)
                 ddeMode = New DdeClient(hrdService, hrdTopic)
                 ddeClientName = "HRD"
             End If
@@ -111,6 +116,9 @@ Public Class clsRigDDE
 
         Try
             If state Then
+                ' The pair made here replaces the earlier one, which is released first.
+                ddeFreq.Dispose()
+                ddeMode.Dispose()
                 If fInterfaceType = enuInterFaceType.INTER_CMDR Then
                     'commander
                     ddeFreq = New DdeClient(cmdrService, cmdrTopic, CType(frm, ISynchronizeInvoke))

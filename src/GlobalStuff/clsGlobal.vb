@@ -764,13 +764,13 @@ Friend Class clsGlobal
         End If
 
         If Subject <> "" Then
-            MailTo = MailTo & "?subject=" & Subject
+            MailTo = MailTo & "?subject=" & Uri.EscapeDataString(Subject)
         End If
 
         If Body <> "" Then
 
             MailTo = MailTo & IIf(Subject = "", "?", "&")
-            MailTo = MailTo & "body=" & Body
+            MailTo = MailTo & "body=" & Uri.EscapeDataString(Body)
             Clipboard.SetText(Body)
 
         End If

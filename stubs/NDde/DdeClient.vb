@@ -22,6 +22,7 @@ Namespace NDde.Client
     End Class
 
     Public Class DdeClient
+        Implements IDisposable
         Public Event Advise As EventHandler(Of DdeAdviseEventArgs)
         Public Event Disconnected As EventHandler(Of DdeDisconnectedEventArgs)
 
@@ -73,6 +74,11 @@ Namespace NDde.Client
             fConnected = False
             If fTimer IsNot Nothing Then fTimer.Dispose()
             fTimer = Nothing
+        End Sub
+
+        ''' <summary>Ends the conversation, if any, and its advise links.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Disconnect()
         End Sub
 
         Private Sub CheckConnected()
