@@ -41,17 +41,17 @@ Partial Public Class Main
     Try
       ' Messages 2024 to 2027 are dispatched to the decoder handlers and never reach the base
       ' form.
-      If m.Msg = 2024 Then DataReady(m.WParam, m.LParam) : Exit Sub
-      If m.Msg = 2025 Then CharReady(m.WParam, m.LParam) : Exit Sub
-      If m.Msg = 2026 Then StatusChange(m.WParam, m.LParam) : Exit Sub
-      If m.Msg = 2027 Then IMDReady(m.WParam, m.LParam) : Exit Sub
-      ' &H16 (WM_ENDSESSION) is swallowed, so the base form never handles it.
-      If m.Msg = &H16 Then Exit Sub
+      If m.Msg = MSG_DATARDY Then DataReady(m.WParam, m.LParam) : Exit Sub
+      If m.Msg = MSG_PSKCHARRDY Then CharReady(m.WParam, m.LParam) : Exit Sub
+      If m.Msg = MSG_STATUSCHANGE Then StatusChange(m.WParam, m.LParam) : Exit Sub
+      If m.Msg = MSG_IMDRDY Then IMDReady(m.WParam, m.LParam) : Exit Sub
+      ' WM_ENDSESSION is swallowed, so the base form never handles it.
+      If m.Msg = WM_ENDSESSION Then Exit Sub
       MyBase.WndProc(m)
     Catch ex As Exception
       ' Exceptions from the decoder messages are dropped with no message box; any other exception
       ' shows its message number and parameters.
-      If (m.Msg >= 2024 And m.Msg <= 2028) Then Exit Sub
+      If (m.Msg >= MSG_DATARDY And m.Msg <= MSG_CLKERROR) Then Exit Sub
       Dim s As String = ex.Message & vbCrLf
       s = s + ex.StackTrace & vbCrLf
       s = s + "message number = " & m.Msg.ToString & vbCrLf

@@ -104,10 +104,9 @@ Friend Class clsGlobal
     Public Shared gwHandle As IntPtr
     Public Shared DrawingWaterFall As Boolean = False
     ''' <summary>
-    ''' The length comes from WM_USER (1024), giving indices 0 to 1023. Changing WM_USER resizes
-    ''' this buffer too.
+    ''' Indices 0 to 1023, the FFT bins DataReady asks fnGetFFTData for.
     ''' </summary>
-    Public Shared FFTData(WM_USER - 1) As Integer
+    Public Shared FFTData(1023) As Integer
     Public Shared FFTStart As Integer = 0
     Public Shared wfBandWidth As Integer = 3000
     Public Shared Transmitting As Boolean = False
