@@ -5,7 +5,7 @@ Imports Pnp.GlobalStuff
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-#Region " "
+#Region "Load"
 
     Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         isAbort = False
@@ -330,11 +330,9 @@ Partial Public Class Main
 
         End If
         If PartialQueue.Count > 0 Then
-            ' Here the variable roles are swapped: mycatchstring holds the file path and
-            ' tmpFileName holds the queued entry.
-            mycatchstring = clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\PartialList"
-            tmpFileName = PartialQueue.Dequeue()
-            clsGlobal.AppendToFile(mycatchstring, tmpFileName)
+            tmpFileName = clsGlobal.UserDir & clsGlobal.MySettings.UserConfigFileName & "\PartialList"
+            mycatchstring = PartialQueue.Dequeue()
+            clsGlobal.AppendToFile(tmpFileName, mycatchstring)
 
         End If
         GC.Collect()

@@ -79,7 +79,7 @@ Partial Public Class Main
 
 
   End Sub
-  Private Sub TimoutTimer_OnTimer(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles TimeOutTimer.Elapsed
+  Private Sub TimeOutTimer_OnTimer(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles TimeOutTimer.Elapsed
 
     fnAbortTX()
     TimeOutTimer.Stop()
@@ -234,7 +234,7 @@ Partial Public Class Main
     End If
 
   End Sub
-  Private Sub TerminateApplicaiton()
+  Private Sub TerminateApplication()
 
     Application.Exit()
 

@@ -311,7 +311,7 @@ Partial Public Class Main
         mi.Checked = True
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnClear.Click
+    Private Sub btnClear_Click(sender As Object, e As EventArgs) Handles btnClear.Click
         edcallsign.Clear()
         edname.Clear()
         edrstrcvd.Clear()

@@ -28,26 +28,26 @@ Public Class clsMenuRenderer
         'Gradient behind Images 
         Using sbBrush As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(e.AffectedBounds, clrImageMarginWhite, clrImageMarginBlue, Drawing2D.LinearGradientMode.Horizontal)
             Using imgLineBrush As SolidBrush = New SolidBrush(clrImageMarginLine)
-                Using highlightpen As SolidBrush = New SolidBrush(Color.White)
+                Using highlightBrush As SolidBrush = New SolidBrush(Color.White)
                     ' The margin line sits just right of the image margin, with a white one-pixel
                     ' line after it. Both start at y=2.
                     Dim imgMarginLine As New Rectangle(e.AffectedBounds.Width, 2, 1, e.AffectedBounds.Height)
                     Dim imgMarginLineHighlight As New Rectangle(e.AffectedBounds.Width + 1, 2, 1, e.AffectedBounds.Height)
 
                     'Gradient behind menu 
-                    Using m_backgroundBrush As SolidBrush = New SolidBrush(clrSubmenuBG)
+                    Using backgroundBrush As SolidBrush = New SolidBrush(clrSubmenuBG)
                         Dim tsRect As New Rectangle(0, 0, e.ToolStrip.Width, e.ToolStrip.Height)
-                        Using m_p As New Pen(clrMenuBorder)
+                        Using borderPen As New Pen(clrMenuBorder)
                             ' Inset so the one-pixel pen ends on the strip's last column and row.
                             Dim tsRectBorder As New Rectangle(0, 1, e.ToolStrip.Width - 1, e.ToolStrip.Height - 2)
 
                             ' Order matters. The whole-strip fill goes first, and the margin
                             ' gradient, lines and border are painted on top of it.
-                            e.Graphics.FillRectangle(m_backgroundBrush, tsRect)
+                            e.Graphics.FillRectangle(backgroundBrush, tsRect)
                             e.Graphics.FillRectangle(sbBrush, e.AffectedBounds)
                             e.Graphics.FillRectangle(imgLineBrush, imgMarginLine)
-                            e.Graphics.FillRectangle(highlightpen, imgMarginLineHighlight)
-                            e.Graphics.DrawRectangle(m_p, tsRectBorder)
+                            e.Graphics.FillRectangle(highlightBrush, imgMarginLineHighlight)
+                            e.Graphics.DrawRectangle(borderPen, tsRectBorder)
                         End Using
                     End Using
                 End Using
@@ -64,9 +64,9 @@ Public Class clsMenuRenderer
             Dim outlineRect As New Rectangle(3, 1, 20, 20)
             Dim fillRect As New Rectangle(4, 2, 18, 18)
 
-            Using outlinePen As SolidBrush = New SolidBrush(clrToolstripBtn_Border)
+            Using outlineBrush As SolidBrush = New SolidBrush(clrToolstripBtn_Border)
                 Using fillBrush As SolidBrush = New SolidBrush(clrCheckBG)
-                    e.Graphics.FillRectangle(outlinePen, outlineRect)
+                    e.Graphics.FillRectangle(outlineBrush, outlineRect)
                     e.Graphics.FillRectangle(fillBrush, fillRect)
                     e.Graphics.DrawImage(e.Image, New Point(5, 3))
                 End Using
@@ -74,9 +74,9 @@ Public Class clsMenuRenderer
         Else
             Dim outlineRect As New Rectangle(3, 1, 20, 20)
             Dim fillRect As New Rectangle(4, 2, 18, 18)
-            Using outlinePen As SolidBrush = New SolidBrush(clrSelectedBG_Drop_Border)
+            Using outlineBrush As SolidBrush = New SolidBrush(clrSelectedBG_Drop_Border)
                 Using fillBrush As SolidBrush = New SolidBrush(clrCheckBG)
-                    e.Graphics.FillRectangle(outlinePen, outlineRect)
+                    e.Graphics.FillRectangle(outlineBrush, outlineRect)
                     e.Graphics.FillRectangle(fillBrush, fillRect)
                     e.Graphics.DrawImage(e.Image, New Point(5, 3))
                 End Using
@@ -117,7 +117,7 @@ Public Class clsMenuRenderer
                 'Toolstrip item
                 Dim menuBounds As Rectangle = New Rectangle(3, 2, e.Item.Width - 6, e.Item.Height - 4)
                 Using gradient As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(menuBounds, clrSelectedBG_White, clrSelectedBG_Header_Blue, Drawing2D.LinearGradientMode.Vertical)
-                    Using outlinePen As SolidBrush = New SolidBrush(clrToolstripBtn_Border)
+                    Using outlineBrush As SolidBrush = New SolidBrush(clrToolstripBtn_Border)
                         e.Graphics.FillRectangle(gradient, menuBounds)
 
                         DrawRoundedRectangle(e.Graphics, menuBounds.Left - 1, menuBounds.Top - 1, menuBounds.Width, menuBounds.Height + 1, 4, clrToolstripBtn_Border)
@@ -129,7 +129,7 @@ Public Class clsMenuRenderer
                 'Submenu item
                 Dim menuBounds As Rectangle = New Rectangle(4, 2, e.Item.Width - 6, e.Item.Height - 4)
                 Using gradient As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(menuBounds, clrSelectedBG_White, clrSelectedBG_Blue, Drawing2D.LinearGradientMode.Vertical)
-                    Using outlinePen As SolidBrush = New SolidBrush(clrSelectedBG_Border)
+                    Using outlineBrush As SolidBrush = New SolidBrush(clrSelectedBG_Border)
                         e.Graphics.FillRectangle(gradient, menuBounds)
 
                         DrawRoundedRectangle(e.Graphics, menuBounds.Left - 1, menuBounds.Top - 1, menuBounds.Width, menuBounds.Height + 1, 6, clrSelectedBG_Border)
@@ -144,7 +144,7 @@ Public Class clsMenuRenderer
             If (CType(e.Item, ToolStripMenuItem).DropDown.Visible AndAlso Not e.Item.IsOnDropDown) Then
                 Dim menuBounds As Rectangle = New Rectangle(3, 2, e.Item.Width - 6, e.Item.Height - 4)
                 Using gradient As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(menuBounds, Color.White, clrSelectedBG_Drop_Blue, Drawing2D.LinearGradientMode.Vertical)
-                    Using outlinePen As SolidBrush = New SolidBrush(clrSelectedBG_Drop_Border)
+                    Using outlineBrush As SolidBrush = New SolidBrush(clrSelectedBG_Drop_Border)
                         e.Graphics.FillRectangle(gradient, menuBounds)
 
                         DrawRoundedRectangle(e.Graphics, menuBounds.Left - 1, menuBounds.Top - 1, menuBounds.Width, menuBounds.Height + 1, 4, clrSelectedBG_Drop_Border)

@@ -146,7 +146,7 @@ Public Class clsRigDDE
                     sfreq = ddeFreq.Request(hrdFreqItem, 6000)
 
                     'modify for local settings like decimal is a , 
-                    Freq = ReplaceFirstOccurrance(sfreq, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
+                    Freq = ReplaceFirstOccurrence(sfreq, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
 
                     Mode = ddeMode.Request(hrdModeItem, 6000)
                     Model = ddeMode.Request(hrdRadioItem, 6000)
@@ -180,7 +180,7 @@ Public Class clsRigDDE
     ''' Only the first match changes: "14074.5" gives "14074,5", "1.2.3" gives "1,2.3". Null or
     ''' empty input returns "", and an empty newValue just removes oldValue.
     ''' </summary>
-    Private Function ReplaceFirstOccurrance(ByVal original As String, ByVal oldValue As String, ByVal newValue As String) As String
+    Private Function ReplaceFirstOccurrence(ByVal original As String, ByVal oldValue As String, ByVal newValue As String) As String
         If String.IsNullOrEmpty(original) Then Return String.Empty
         If String.IsNullOrEmpty(oldValue) Then Return original
         If String.IsNullOrEmpty(newValue) Then newValue = String.Empty
@@ -200,7 +200,7 @@ Public Class clsRigDDE
             RaiseEvent OnFreq(fStr)
         Else
             'hrd
-            RaiseEvent OnFreq(ReplaceFirstOccurrance(fStr, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
+            RaiseEvent OnFreq(ReplaceFirstOccurrence(fStr, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
         End If
     End Sub
 
@@ -349,7 +349,7 @@ Public Class clsRigDDE
         Else
             'hrd
             sfreq = ddeFreq.Request(hrdFreqItem, 6000)
-            Freq = ReplaceFirstOccurrance(sfreq, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
+            Freq = ReplaceFirstOccurrence(sfreq, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
         End If
         ' Divides the rig value by 1000: "14074000" returns "14074". The string is parsed with
         ' current culture rules, which is why HRD's dot becomes the culture's decimal mark first.

@@ -159,10 +159,10 @@ Friend Class clsGlobal
     ''' ProcessName carries no ".exe", so pass the bare name.
     ''' </summary>
     Public Shared Function IsProcessRunning(ByVal name As String) As Boolean
-        Dim clsProcess As Process() = Process.GetProcesses()
+        Dim processes As Process() = Process.GetProcesses()
 
-        For Each clsProcess_Loopvariable As Process In clsProcess
-            If clsProcess_Loopvariable.ProcessName = name Then
+        For Each proc As Process In processes
+            If proc.ProcessName = name Then
                 Return True
             End If
         Next

@@ -85,7 +85,7 @@ Public Class BeaconTests
     ''' <summary>Abort TX or the TX watchdog during an ID's preamble drops the ID's payload.</summary>
     <Theory>
     <InlineData("AbortTXToolStripMenuItem_Click")>
-    <InlineData("TimoutTimer_OnTimer")>
+    <InlineData("TimeOutTimer_OnTimer")>
     Public Sub EndingTXDuringThePreambleDropsThePayload(ByVal ender As String)
         Dim m As Main = StartMain("Preamble=PNP")
         Try
