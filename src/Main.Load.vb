@@ -40,7 +40,6 @@ Partial Public Class Main
         ' Everything from here on runs only when startup passed both checks above.
         If isAbort = False Then
 
-        Dim tmp As String
         Dim arg As Integer
 
         ' Settings hold seconds and the timers want milliseconds, e.g. a setting of 30 gives
@@ -113,8 +112,7 @@ Partial Public Class Main
         wftimer.Enabled = True
         Timer_SigLvel.Enabled = True
         pskcoreLib.fnSetFFTMode(clsGlobal.MySettings.FFTAverage, clsGlobal.MySettings.FFTMaxScale, clsGlobal.MySettings.FFTClip)
-        tmp = clsGlobal.MySettings.CwID & "  "
-        pskcoreLib.fnSetCWIDString(tmp)
+        pskcoreLib.fnSetCWIDString(clsGlobal.MySettings.CwID & "  ")
         clsGlobal.SetPTT()
 
         DoPnpStatus()
@@ -131,8 +129,7 @@ Partial Public Class Main
         SetWaterfallHeight(clsGlobal.MySettings.wfHeight)
 
         'Setup the livex stuff
-        Dim appver1 As String = Application.ProductVersion
-        Dim Version As String = clsGlobal.ParseVersion(appver1)
+        Dim Version As String = clsGlobal.ParseVersion(Application.ProductVersion)
         Dim mypt As String = "user " & clsGlobal.MySettings.Callsign & " pass " & clsGlobal.dovalidationcode(clsGlobal.MySettings.Callsign) & " vers " & Application.ProductName & " " & Version & " (" & clsGlobal.tband(clsGlobal.MySettings.Band) & ")"
         MyLivex = New LivexStuff.clsLivex(mypt, clsGlobal.MySettings.Host1, clsGlobal.MySettings.port1, clsGlobal.MySettings.Host2, clsGlobal.MySettings.port2, clsGlobal.MySettings.Host3, clsGlobal.MySettings.port3)
         MyLivex.LogFileName = clsGlobal.UserDir & "\LivexLogger.txt"

@@ -149,7 +149,7 @@ Partial Public Class Main
       Dim len As Integer = RXBuffer(channel).Lines.Length
       ' After the appended CrLf the last line is empty, so the completed line is the one before
       ' it.
-      s1 = RXBuffer(channel).Lines(len - 2).ToString.Replace(Chr(182), "").Replace(Chr(171), "")
+      s1 = RXBuffer(channel).Lines(len - 2).Replace(Chr(182), "").Replace(Chr(171), "")
       s = s1.Replace(vbLf, "").Replace(vbCr, "").Trim
       ' A full CRC pass is queued and sent with flag 0; only a partial match is sent with flag 1
       ' and can reach the robot.
@@ -216,7 +216,7 @@ Partial Public Class Main
     Dim offset As Integer = lParam
     If offset < 9 Then
       offset = lParam ' Scope
-    ElseIf (offset Xor 0) <> 0 Then
+    ElseIf offset <> 0 Then
       offset = offset Xor &H80 ' Spectrum
     End If
 

@@ -332,7 +332,6 @@ Partial Public Class Main
     Private Sub SendBeacon()
         Dim de As String
         Dim chk As Integer
-        Dim btext As String
         Dim channel As Integer
         Dim xfreq As Integer
         Dim preamtime As Integer
@@ -455,8 +454,6 @@ Partial Public Class Main
     End Sub
     Public Sub SendToLiveX(buf As String, CatchType As Integer, freq As Integer, imd_s As Integer)
         Dim sfrq As String
-        Dim temp As Integer
-        Dim sdt As String
         Dim imd As String
         Dim sbuff As String
         Dim tidx As Integer

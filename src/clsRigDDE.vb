@@ -1,7 +1,6 @@
 Option Strict On
 
 Imports NDde.Client
-Imports System.ComponentModel
 
 ''' <summary>
 ''' Wraps one DDE conversation pair to either rig program so callers see the same events and calls
@@ -121,9 +120,9 @@ Public Class clsRigDDE
                 ddeMode.Dispose()
                 If fInterfaceType = enuInterFaceType.INTER_CMDR Then
                     'commander
-                    ddeFreq = New DdeClient(cmdrService, cmdrTopic, CType(frm, ISynchronizeInvoke))
+                    ddeFreq = New DdeClient(cmdrService, cmdrTopic, frm)
                     ddeFreq.Connect()
-                    ddeMode = New DdeClient(cmdrService, cmdrTopic, CType(frm, ISynchronizeInvoke))
+                    ddeMode = New DdeClient(cmdrService, cmdrTopic, frm)
                     ddeMode.Connect()
 
                     ' Format 1 is CF_TEXT; a hot link (True) carries the text in each Advise,
@@ -136,9 +135,9 @@ Public Class clsRigDDE
                     Model = ddeMode.Request(cmdrRadioItem, 6000)
                 Else
                     'HRD
-                    ddeFreq = New DdeClient(hrdService, hrdTopic, CType(frm, ISynchronizeInvoke))
+                    ddeFreq = New DdeClient(hrdService, hrdTopic, frm)
                     ddeFreq.Connect()
-                    ddeMode = New DdeClient(hrdService, hrdTopic, CType(frm, ISynchronizeInvoke))
+                    ddeMode = New DdeClient(hrdService, hrdTopic, frm)
                     ddeMode.Connect()
 
                     ddeFreq.StartAdvise(hrdFreqItem, 1, True, 6000)
@@ -212,29 +211,25 @@ Public Class clsRigDDE
     Public Sub SendData(_freq As String, _mode As String)
         Dim tmp As String
         Dim strTmpFreq As String
-        Dim strTmpMode As String
         Dim strLenFreq As String
         Dim strLenMode As String
 
         Dim hrdFreq As String
-        Dim hrdMode As String
 
 
         If fInterfaceType = enuInterFaceType.INTER_CMDR Then
             'commander
             'send freq in khz
             strTmpFreq = CStr(CDbl(_freq) * 1000)
-            strTmpMode = _mode
             strLenFreq = Len(strTmpFreq).ToString
-            strLenMode = Len(strTmpMode).ToString
-            tmp = "000xcvrfreqmode" & "<xcvrfreq:" & strLenFreq & ">" & strTmpFreq & "<xcvrmode:" & strLenMode & ">" & strTmpMode
+            strLenMode = Len(_mode).ToString
+            tmp = "000xcvrfreqmode" & "<xcvrfreq:" & strLenFreq & ">" & strTmpFreq & "<xcvrmode:" & strLenMode & ">" & _mode
             ddeFreq.TryExecute(tmp, 600)
         Else
             ' Multiplied by 1000000 and rounded to an integer: "14.074" becomes "14074000".
             hrdFreq = CStr(CInt(CDbl(_freq) * 1000000))
-            hrdMode = _mode
             ddeMode.TryExecute("freq " & hrdFreq, 6000)
-            ddeMode.TryExecute("drop mode=" & hrdMode, 6000)
+            ddeMode.TryExecute("drop mode=" & _mode, 6000)
 
         End If
     End Sub

@@ -306,12 +306,12 @@ Friend Class clsGlobal
 
             For j = 0 To 8 - 1
                 If ((short_last Xor short_c) And &H8000) > 0 Then
-                    short_last = (CType(short_last << 1, UInt16) Xor &H1021)
+                    short_last = ((short_last << 1) Xor &H1021)
                 Else
-                    short_last = CType(short_last << 1, UInt16)
+                    short_last = short_last << 1
                 End If
 
-                short_c = CType(short_c << 1, UInt16)
+                short_c = short_c << 1
             Next
 
             ccittab(i) = short_last
@@ -690,20 +690,20 @@ Friend Class clsGlobal
         [Long] += 180
         Dim c As UInt16 = CType(Int([Long] / 20), UInt16)
         [Long] -= c * 20
-        gl(0) = Chr(CType(65 + c, Integer))
+        gl(0) = Chr(65 + c)
         c = CType(Math.Truncate(Lat / 10), UInt16)
         Lat -= c * 10
-        gl(1) = Chr(CType(65 + c, Integer))
+        gl(1) = Chr(65 + c)
         Dim i As UInt16 = CType(Math.Truncate([Long] / 2), UInt16)
         Dim j As UInt16 = CType(Math.Truncate(Lat), UInt16)
         [Long] -= i * 2
         Lat -= j
-        gl(2) = Chr(CType(48 + i, Integer))
-        gl(3) = Chr(CType(48 + j, Integer))
+        gl(2) = Chr(48 + i)
+        gl(3) = Chr(48 + j)
         Dim k As UInt16 = CType(Math.Truncate(12.0 * [Long]), UInt16)
         Dim l As UInt16 = CType(Math.Truncate(24.0 * Lat), UInt16)
-        gl(4) = Chr(CType(65 + k, Integer))
-        gl(5) = Chr(CType(65 + l, Integer))
+        gl(4) = Chr(65 + k)
+        gl(5) = Chr(65 + l)
         Return gl(0) & gl(1) & gl(2) & gl(3) & gl(4) & gl(5)
     End Function
 
