@@ -166,7 +166,7 @@ Public Class Robot
                     Threading.Thread.Sleep(1000)
                     clsGlobal.MySerialPort.Close()
                 Case 4
-                    clsGlobal.aBeep(1000, 500)
+                    clsGlobal.Beep(1000, 500)
             End Select
         Catch ex As Exception
             If clsGlobal.MySerialPort.IsOpen Then clsGlobal.MySerialPort.Close()

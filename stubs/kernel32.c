@@ -1,10 +1,10 @@
 /*
  * Stand-in for the Windows kernel32.dll entries the program declares in clsGlobal:
- * GetSystemTime and SetSystemTime (the time test, in UTC) and aBeep (the alerter's speaker beep).
+ * GetSystemTime and SetSystemTime (the time test, in UTC) and Beep (the alerter's speaker beep).
  * Built as libkernel32.so beside Pnp.exe; App.config maps kernel32.dll to it.
  * GetSystemTime reads this machine's real clock. SetSystemTime never sets the clock: the
- * requested time is recorded instead, as aBeep records the beep, one line per call
- * ("SetSystemTime YYYY-MM-DD HH:MM:SS.mmm", "aBeep <freq> <duration>") appended to the file named
+ * requested time is recorded instead, as Beep records the beep, one line per call
+ * ("SetSystemTime YYYY-MM-DD HH:MM:SS.mmm", "Beep <freq> <duration>") appended to the file named
  * by the environment variable PNP_KERNEL32_LOG (nothing is recorded when it is unset).
  */
 #include <stdio.h>
@@ -52,8 +52,8 @@ int SetSystemTime(const SYSTEMTIME *st)
     return 1;
 }
 
-int aBeep(int freq, int duration)
+int Beep(int freq, int duration)
 {
-    record("aBeep %d %d\n", freq, duration, 0, 0, 0, 0, 0);
+    record("Beep %d %d\n", freq, duration, 0, 0, 0, 0, 0);
     return 1;
 }

@@ -93,7 +93,7 @@ Friend Class clsGlobal
                              ByVal wMsg As Integer, _
                              ByVal wParam As Integer, _
                              ByVal lParam As Integer) As Integer
-    Public Declare Function aBeep Lib "KERNEL32.DLL" _
+    Public Declare Function Beep Lib "KERNEL32.DLL" _
                             (ByVal dwFreq As Integer, _
                              ByVal dwDuration As Integer) As Boolean
 

@@ -109,7 +109,7 @@ Public Class RobotTests
             CallPrivate(c, "SaveRobotPage")
         End Using
         Environment.SetEnvironmentVariable("PNP_KERNEL32_LOG", Nothing)
-        Assert.Equal("aBeep 1000 500", File.ReadAllText(beeps).Trim)
+        Assert.Equal("Beep 1000 500", File.ReadAllText(beeps).Trim)
         Dim r As New Robot(clsGlobal.MySettings.FileNameConfig)
         Assert.Equal({3, 3, 4000, 4}, {r.MyCallCount, r.DxCallCount, r.TXDelay, r.AlertType})
         Assert.Equal("QRV" & vbCrLf & "ROBOT", r.Preamble)
