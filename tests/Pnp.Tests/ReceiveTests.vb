@@ -1,5 +1,5 @@
 ''' <summary>
-''' The receive path (J4): channel readings each Timer_SigLvel tick, catches and partial catches
+''' The receive path: channel readings each Timer_SigLvel tick, catches and partial catches
 ''' of received lines, and TX text echoed back by the modem.
 ''' </summary>
 Public Class ReceiveTests
