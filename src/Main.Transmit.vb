@@ -454,7 +454,7 @@ Partial Public Class Main
     End Sub
     Public Sub SendToLiveX(buf As String, CatchType As Integer, freq As Integer, imd_s As Integer)
         Dim sfrq As String
-        Dim imd As String
+        Dim simd As String
         Dim sbuff As String
         Dim tidx As Integer
         Dim tstr As String
@@ -467,13 +467,13 @@ Partial Public Class Main
         Else
             sfrq = (freq - clsGlobal.MySettings.TXFreq).ToString("D4")
         End If
-        imd = "---"
+        simd = "---"
         ' 999 means no IMD reading and gives "---". Other values are signed two digits, so 7 gives
         ' "+07" and -25 gives "-25".
         If (imd_s <> 999) Then
-            imd = imd_s.ToString("D2")
+            simd = imd_s.ToString("D2")
             If Not (imd_s < 0) Then
-                imd = "+" & imd
+                simd = "+" & simd
             End If
         End If
 
@@ -498,21 +498,21 @@ Partial Public Class Main
             ' PS marks a full catch. PF (type 1) and PQ (any other type) use the same grid,
             ' TMSTAMP, offset, IMD and version layout, with buf appended after the brace.
             sbuff = sbuff & "{PS" & clsGlobal.MySettings.Grid.ToUpper & _
-                            MsgEnd & sfrq & imd & clsGlobal.AppVersion & "}"
+                            MsgEnd & sfrq & simd & clsGlobal.AppVersion & "}"
         ElseIf CatchType = 1 Then
             sbuff = "NOKNOW>"
             sbuff = sbuff & clsGlobal.tband(clsGlobal.MySettings.Band)
             sbuff = sbuff & "," & clsGlobal.MySettings.Callsign.ToUpper
             sbuff = sbuff & ",TCPIP*:{PF"
             sbuff = sbuff & clsGlobal.MySettings.Grid.ToUpper & _
-                            MsgEnd & sfrq & imd & clsGlobal.AppVersion & "}" & buf
+                            MsgEnd & sfrq & simd & clsGlobal.AppVersion & "}" & buf
         Else
             sbuff = "NOKNOW>"
             sbuff = sbuff & clsGlobal.tband(clsGlobal.MySettings.Band)
             sbuff = sbuff & "," & clsGlobal.MySettings.Callsign.ToUpper
             sbuff = sbuff & ",TCPIP*:{PQ"
             sbuff = sbuff & clsGlobal.MySettings.Grid.ToUpper & _
-                            MsgEnd & sfrq & imd & clsGlobal.AppVersion & "}" & buf
+                            MsgEnd & sfrq & simd & clsGlobal.AppVersion & "}" & buf
         End If
         ' Every report is cached with a sortable UTC stamp even when LiveX is off. The cache goes
         ' out on the next connect, such as from Send Catch.
