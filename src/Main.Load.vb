@@ -129,8 +129,7 @@ Partial Public Class Main
         SetWaterfallHeight(clsGlobal.MySettings.wfHeight)
 
         'Setup the livex stuff
-        Dim Version As String = clsGlobal.ParseVersion(Application.ProductVersion)
-        Dim mypt As String = "user " & clsGlobal.MySettings.Callsign & " pass " & clsGlobal.dovalidationcode(clsGlobal.MySettings.Callsign) & " vers " & Application.ProductName & " " & Version & " (" & clsGlobal.tband(clsGlobal.MySettings.Band) & ")"
+        Dim mypt As String = "user " & clsGlobal.MySettings.Callsign & " pass " & clsGlobal.dovalidationcode(clsGlobal.MySettings.Callsign) & " vers " & Application.ProductName & " " & clsGlobal.AppVersion & " (" & clsGlobal.tband(clsGlobal.MySettings.Band) & ")"
         MyLivex = New LivexStuff.clsLivex(mypt, clsGlobal.MySettings.Host1, clsGlobal.MySettings.port1, clsGlobal.MySettings.Host2, clsGlobal.MySettings.port2, clsGlobal.MySettings.Host3, clsGlobal.MySettings.port3)
         MyLivex.LogFileName = clsGlobal.UserDir & "\LivexLogger.txt"
         tmrFirstRun.Enabled = True
