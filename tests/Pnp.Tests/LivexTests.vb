@@ -111,7 +111,7 @@ Public Class LivexTests
             Dim hr As Integer = Date.UtcNow.Hour
             Assert.Matches("^K1ABC +IO91WM +53 +5346 PHG2360 ", shown(1))
             Assert.Matches("^W1AW +FN31PR +243 +70 PHG5130 ", shown(2))
-            Assert.Equal("2", shown(2).Substring(shown(0).IndexOf("Last heard") + 17 + 3 * hr, 3).Trim)
+            Assert.Equal("2", shown(2).Substring(shown(0).IndexOf("Last heard") + 16 + 3 * hr, 3).Trim)
             Assert.True(IO.File.Exists(clsGlobal.CatchListFileName))
         Finally
             StopMain(m)
