@@ -4,7 +4,8 @@
  * calling System.Windows.Forms.XplatUI.PostMessage through the Mono runtime's exported API, so
  * the window's WndProc receives it on the UI thread as on Windows. A call from a managed thread
  * names the application domain the windows live in; a native thread (the modem stand-in's) posts
- * into the domain last named, or the root domain before any. A managed caller is inside a
+ * into the domain last named, or the root domain before any. Only a thread the runtime does not
+ * know yet (the modem stand-in's, on its first post) is attached. A managed caller is inside a
  * P/Invoke, so the calls into the runtime run in a GC-unsafe region, as the runtime's own do.
  */
 #include <stdint.h>
@@ -31,7 +32,8 @@ int PostMessageA(int hwnd, int msg, int wparam, int lparam)
 
     if (mono_domain_get())
         domain = mono_domain_get();
-    mono_thread_attach(domain ? domain : mono_get_root_domain());
+    else
+        mono_thread_attach(domain ? domain : mono_get_root_domain());
     cookie = mono_threads_enter_gc_unsafe_region(&stackdata);
     if (!method) {
         void *image = mono_image_loaded("System.Windows.Forms");
