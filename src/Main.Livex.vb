@@ -5,9 +5,14 @@ Partial Public Class Main
 
 #Region "LiveX"
     ''' <summary>
-    ''' The server indicator names the report server that answered. Raised on the LiveX thread.
+    ''' The server indicator names the report server that answered. Raised on the LiveX thread,
+    ''' so the call is handed to the form's thread.
     ''' </summary>
     Private Sub MyLivex_Connected(ByVal host As String) Handles MyLivex.Connected
+        If InvokeRequired Then
+            BeginInvoke(New Action(Of String)(AddressOf MyLivex_Connected), host)
+            Return
+        End If
         lblServer.Text = host
         pnlServer1.BackColor = Color.LightGreen
         LivexOutputToolStripMenuItem.Enabled = True
