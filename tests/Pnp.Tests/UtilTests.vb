@@ -62,6 +62,7 @@ Public Class UtilTests
                         End Using
                     Loop
                 Catch ex As SocketException
+                Catch ex As InvalidOperationException
                 End Try
             End Sub) With {.IsBackground = True}
         server.Start()
